@@ -1,0 +1,57 @@
+Partial Class frmReplays
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuMain As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuReplay As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFindReplay As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuRating As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNoRating As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRating1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRating2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRating3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRating4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRating5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRating6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRating7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRating8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRating9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRating10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuCloseWindow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSelectAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPanels As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReplayViewToolBar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStatusBar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTreeFolders As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tvFolders As System.Windows.Forms.TreeView
+    Friend WithEvents BottomToolStripPanel As System.Windows.Forms.ToolStripPanel
+    Friend WithEvents TopToolStripPanel As System.Windows.Forms.ToolStripPanel
+    Friend WithEvents RightToolStripPanel As System.Windows.Forms.ToolStripPanel
+    Friend WithEvents LeftToolStripPanel As System.Windows.Forms.ToolStripPanel
+    Friend WithEvents ContentPanel As System.Windows.Forms.ToolStripContentPanel
+    Friend WithEvents spltMain As System.Windows.Forms.SplitContainer
+    Friend WithEvents ssMain As System.Windows.Forms.StatusStrip
+    Friend WithEvents tsFolderName As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsLabelFolderName As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents lvReplays As System.Windows.Forms.ListView
+    Friend WithEvents cmFolders As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cmtsRefreshAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmtsReplaysFolder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmtsNewFolder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LayoutPublic As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Layout_TopSide As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tsLabelGamePlayed As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents chNick As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chFaction As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chColor As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chTeam As System.Windows.Forms.ColumnHeader
+    Friend WithEvents sbtnListView As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents tsCardsView As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsLargeIconsView As System.Windows.Forms.ToolStripMenuItem
+End Class
