@@ -30,6 +30,7 @@ Public Module ProgramEngine
     Public Const DefaultReplayName As String = "00000000.rep"
     Public Const ProgramVersion As String = "1.3"
     Public Const DefaultRenameMask As String = "%gt% [%gd%, %gm%] %ar% [%mn%]"
+    Public Const AutorunKey As String = "Software\Microsoft\Windows\CurrentVersion\Run"
 
 #End Region
 
@@ -188,6 +189,68 @@ Public Module ProgramEngine
     End Sub
 
     ''' <summary>
+    ''' The mirror of ShowSettings: every frmMain control back into its setting, the .rep association
+    ''' and the autorun entry into the registry, then a save, since SaveMySettingsOnExit is off.
+    ''' </summary>
+    Public Sub SaveSettings()
+        Dim Config As My.MySettings = My.Settings
+        With frmMain
+            SaveTreeNodes(.tvRenameOptions.Nodes)
+            Config.Player_StartPlayImmediatly = .chkStartPlayImmediatly.Checked
+            Config.Player_CloseAfterStop = .chkCloseAfterStop.Checked
+            Config.Player_UseCloseHotkey = .chkUseCloseHotkey.Checked
+            Config.Player_RunGameInWindow = .chkRunInWindow.Checked
+            Config.NotifyAutosaveChange = .chkPlayAutosaveChange.Checked
+            Config.Autosave_Flag = .chkEnableAutoSave.Checked
+            Config.MoveTo_UseAdvanced_Flag = .chkUseAdvancedMove.Checked
+            Config.NotifyWhenDone = .chkNotifyWhenDone.Checked
+            Config.UseStandartNotify = .chkUseStandartNotifySound.Checked
+            Config.UseTrayIcon = .chkTrayIcon.Checked
+            Config.StartWithWindows = .chkAutoRun.Checked
+            Config.StartMinimized = .chkRunMinimized.Checked
+            Config.Autosave_EvenIfSize = .chkRenameEvenIfSize.Checked
+            Config.Autosave_SizeCheck = .chkRenameSizeCheck.Checked
+            Config.CopyPath_Flag = .chkCopyPath.Checked
+            Config.MainWindowAlwaysOnTop = .chkAlwaysOnTop.Checked
+            Config.Hotkey_Control = .chkHotkeyControl.Checked
+            Config.Hotkey_Shift = .chkHotkeyShift.Checked
+            Config.Hotkey_Alt = .chkHotkeyAlt.Checked
+            Config.MoveTo_AdvFolders_Flag = .chkMoveToAdvFolders.Checked
+            Config.Hotkey_Flag = .optSaveOnHotkey.Checked
+            Config.CopyPath_CopyText_Flag = .optCopyTextPath.Checked
+            Config.MinimumReplaySizeToSave = .udMinReplaySize.Value
+            Config.Hotkey_TheHotkey = .txtHotkey.Tag
+            Config.Autosave_Mask = .txtRenameMask.Text
+            Config.UserNotifyPath = .txtNotifySound.Text
+            Config.ReplaysFolderPath = .txtReplayDir.Text
+            Config.MoveTo_TheFolder_Path = .txtMoveAfterSave.Text
+            Config.MoveTo_AdvFolders_Mask = .txtMoveAfterSaveMask.Text
+            If .chkRepFiles.Checked Then
+                ExtractIcon()
+                Config.RepFileAssociation = WriteRepAssociation(Application.ExecutablePath, Path.Combine(Application.StartupPath, "ReplayIcon.ico"))
+            Else
+                Config.RepFileAssociation = ClearRepAssociation()
+            End If
+            If .chkAutoRun.Checked Then
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\" & AutorunKey, "EvdeLix .NET", """" & Application.ExecutablePath & """")
+            Else
+                My.Computer.Registry.CurrentUser.OpenSubKey(AutorunKey, True)?.DeleteValue("EvdeLix .NET", False)
+            End If
+        End With
+        Config.Save()
+    End Sub
+
+    ''' <summary>
+    ''' Each node, children too, goes into the TreeView_ setting named after it.
+    ''' </summary>
+    Private Sub SaveTreeNodes(ByVal Nodes As TreeNodeCollection)
+        For Each Node As TreeNode In Nodes
+            My.Settings("TreeView_" & Node.Name) = Node.Checked
+            SaveTreeNodes(Node.Nodes)
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Reads the saved settings, not the live tree, so unsaved checkbox changes are not reflected.
     ''' </summary>
     Public Function GetRenamingRules() As clsRenameRules
@@ -341,6 +404,14 @@ Public Module ProgramEngine
             End Try
         End If
     End Sub
+
+    ''' <summary>
+    ''' The name of the key with this virtual-key code, as the Keys enumeration spells it: 96 gives
+    ''' "NumPad0".
+    ''' </summary>
+    Public Function GetKeyName(ByVal KeyCode As Integer) As String
+        Return CType(KeyCode, Keys).ToString()
+    End Function
 
     Public Sub LoadClanTags()
         ClanList = Split(My.Resources.ResourceManager.GetObject("ClanList"), vbCrLf)
