@@ -114,7 +114,7 @@ Public Class frmInfo
 
     End Sub
 
-    Private Sub lvInfo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lvInfo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lvInfo.SelectedIndexChanged
         cmdCopy.Enabled = (lvInfo.SelectedItems.Count > 0)
     End Sub
 

@@ -45,7 +45,11 @@ Public Class frmROTW
 
     Sub LoadListView(ReplayPack() As clsReplay)
         'Загружаем набор реплеев сюда
-
+        For Each Replay As clsReplay In ReplayPack
+            Dim Group As ListViewGroup = Me.lvReplays.Groups(Replay.Owner)
+            If Group Is Nothing Then Group = Me.lvReplays.Groups.Add(Replay.Owner, "Повторы " & Replay.Owner)
+            Me.lvReplays.Items.Add(Replay.GameInfo).Group = Group
+        Next
     End Sub
 
     Private Sub picToday_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles picToday.Paint
