@@ -413,6 +413,18 @@ Public Module ProgramEngine
         Return CType(KeyCode, Keys).ToString()
     End Function
 
+    ''' <summary>
+    ''' Opens a folder or a web address as the shell does, in the file manager or the browser. Mono's
+    ''' shell execute gives up before it reaches xdg-open, so there xdg-open is started by name.
+    ''' </summary>
+    Public Sub OpenInShell(ByVal Target As String)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", """" & Target & """")
+        Else
+            Process.Start(Target)
+        End If
+    End Sub
+
     Public Sub LoadClanTags()
         ClanList = Split(My.Resources.ResourceManager.GetObject("ClanList"), vbCrLf)
     End Sub

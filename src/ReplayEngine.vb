@@ -61,7 +61,7 @@ Public Module ReplayEngine
 
         OfficialReplayDirectory = _
           Path.Combine(OfficialReplayDirectory, _
-                     "Command and Conquer Generals Zero Hour Data\Replays")
+                     "Command and Conquer Generals Zero Hour Data", "Replays")
 
 
         ' Falls back to the desktop when the game's replay folder does not exist.
@@ -212,7 +212,7 @@ Public Module ReplayEngine
             For II = 0 To IO.Path.GetInvalidPathChars.GetUpperBound(0)
                 NewPath = NewPath.Replace(IO.Path.GetInvalidPathChars()(II), "")
             Next
-            If My.Settings.MoveTo_UseAdvanced_Flag And Directory.Exists(My.Settings.MoveTo_TheFolder_Path) Then
+            If Not DontMove And My.Settings.MoveTo_UseAdvanced_Flag And Directory.Exists(My.Settings.MoveTo_TheFolder_Path) Then
                 If My.Settings.MoveTo_AdvFolders_Flag Then
                     Dim Rules As New clsRenameRules
                     Dim Mask As String = My.Settings.MoveTo_AdvFolders_Mask
@@ -244,7 +244,8 @@ Public Module ReplayEngine
                     NewPath = IO.Path.Combine(My.Settings.MoveTo_TheFolder_Path, NewPath)
                 End If
             Else
-                ' Without an existing target folder, the replay is renamed in its own folder.
+                ' Without an existing target folder, or when asked not to move, the replay is renamed in its
+                ' own folder.
                 NewPath = IO.Path.Combine(IO.Path.GetDirectoryName(Path), NewPath)
             End If
 

@@ -13,6 +13,6 @@ Public NotInheritable Class frmAbout
     End Sub
 
     Private Sub llblMySite_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles llblMySite.LinkClicked
-        Process.Start("http://evdelix.example/projects/evdelix/", "open")
+        OpenInShell("http://evdelix.example/projects/evdelix/")
     End Sub
 End Class

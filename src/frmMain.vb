@@ -148,7 +148,7 @@ Public Class frmMain
     Private Sub OpenFolder(ByVal FolderPath As String)
         ' A missing folder, or no file manager to open it, leaves nothing to show.
         Try
-            If Directory.Exists(FolderPath) Then Process.Start(FolderPath)
+            If Directory.Exists(FolderPath) Then OpenInShell(FolderPath)
         Catch ex As Exception
         End Try
     End Sub

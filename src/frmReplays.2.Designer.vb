@@ -21,6 +21,7 @@ Partial Class frmReplays
     Friend WithEvents mnuCloseWindow As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEdit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPaste As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuDelete As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuSelectAll As System.Windows.Forms.ToolStripMenuItem

@@ -8,6 +8,8 @@ Partial Public Class frmReplays
     End Sub
 
     Private Sub frmReplays_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' FullPath joins the folder nodes into a path of this platform.
+        tvFolders.PathSeparator = IO.Path.DirectorySeparatorChar
         ' Restore Replays State and Size
         Me.WindowState = My.Settings.ReplayViewer_State
         Me.Size = My.Settings.ReplayViewer_Size

@@ -8,11 +8,12 @@ Partial Public Class frmReplays
             ' Each drive is handled in its own Try, so a drive that throws does not stop the rest.
             Try
                 ' Drive nodes are keyed and labelled by the root without its backslash, e.g. "C:\"
-                ' becomes "C:". FullPath then joins nodes with "\" into real paths, and
+                ' becomes "C:"; the label of "/" is empty. FullPath then joins nodes with the directory
+                ' separator into real paths, such as "/home/a", and
                 ' RefreshExplorer finds drives by this key. Drives already present are skipped, so
                 ' repeated calls only add new ones.
                 If Me.tvFolders.Nodes.Item(Root(I).RootDirectory.FullName.Replace("\", "")) Is Nothing Then
-                    Dim Folder As TreeNode = Me.tvFolders.Nodes.Add(Root(I).RootDirectory.FullName.Replace("\", ""), Root(I).RootDirectory.FullName.Replace("\", ""))
+                    Dim Folder As TreeNode = Me.tvFolders.Nodes.Add(Root(I).RootDirectory.FullName.Replace("\", ""), Root(I).RootDirectory.FullName.Replace("\", "").TrimEnd(IO.Path.DirectorySeparatorChar))
                     Select Case Root(I).DriveType
                         Case IO.DriveType.CDRom, IO.DriveType.Ram
                             Folder.ImageKey = "DVD_DRIVE.png"
@@ -234,9 +235,10 @@ Partial Public Class frmReplays
         RefactoryRootDirectories() ' добавляем новые корневые папки
 
         ' сначала обновляем корневые папки
-        Dim SerialFolders() As String = Split(Path, "\") ' этот массив, состоящий из папок, позволяет отследить по пути цепочку папок, которые раскрывает после обновления. по сути, сюда входит каждый из членов пути, плюс не забываем о "\" в конце
-        ' Splitting "C:\a\b" gives {"C:", "a", "b"}.
-        Dim CurrentPartFolderNode As TreeNode = Me.tvFolders.Nodes.Find(SerialFolders(0), False)(0) 'это у нас тип переменная, которая в данный момент будет ссылаться на каждую из папок по очереди
+        Dim SerialFolders() As String = Split(Path, IO.Path.DirectorySeparatorChar) ' этот массив, состоящий из папок, позволяет отследить по пути цепочку папок, которые раскрывает после обновления. по сути, сюда входит каждый из членов пути, плюс не забываем о "\" в конце
+        ' Splitting "C:\a\b" gives {"C:", "a", "b"}, and "/a/b" {"", "a", "b"}; the drive node is keyed
+        ' by the path's root less "\", as RefactoryRootDirectories adds it.
+        Dim CurrentPartFolderNode As TreeNode = Me.tvFolders.Nodes.Find(IO.Path.GetPathRoot(Path).Replace("\", ""), False)(0) 'это у нас тип переменная, которая в данный момент будет ссылаться на каждую из папок по очереди
 
         For I = 1 To SerialFolders.GetUpperBound(0) - 1 'этим циклом обновляем все дочерние папки до параноидальной последней
             If CurrentPartFolderNode.Nodes(SerialFolders(I)) Is Nothing Then

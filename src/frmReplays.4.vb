@@ -56,7 +56,7 @@ Partial Public Class frmReplays
 
             ' The address is appended to the query string as is. The URL opens through the shell
             ' in the default browser.
-            Process.Start("http://www.db.ripe.net/whois?searchtext=" & NeedIP, "open")
+            OpenInShell("http://www.db.ripe.net/whois?searchtext=" & NeedIP)
 
         Catch ex As Exception
 
@@ -209,7 +209,7 @@ Partial Public Class frmReplays
         End If
     End Sub
 
-    Private Sub mnuPaste_Click(sender As Object, e As EventArgs)
+    Private Sub mnuPaste_Click(sender As Object, e As EventArgs) Handles mnuPaste.Click
         Dim Files As Specialized.StringCollection
         Dim TargetFolder As String
 
@@ -268,7 +268,7 @@ Retry:
         'Открыть в проводнике
         Try
             ' Opens the folder path through the shell, which shows it in Explorer.
-            Process.Start(tvFolders.SelectedNode.FullPath, "open")
+            OpenInShell(tvFolders.SelectedNode.FullPath)
         Catch ex As Exception
 
         End Try

@@ -37,6 +37,7 @@ Partial Class frmReplays
         Me.mnuCloseWindow = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEdit = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuCopy = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuPaste = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuDelete = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuSelectAll = New System.Windows.Forms.ToolStripMenuItem()
@@ -338,7 +339,7 @@ Partial Class frmReplays
         '
         'mnuEdit
         '
-        Me.mnuEdit.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuCopy, Me.mnuDelete, Me.ToolStripSeparator5, Me.mnuSelectAll})
+        Me.mnuEdit.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuCopy, Me.mnuPaste, Me.mnuDelete, Me.ToolStripSeparator5, Me.mnuSelectAll})
         Me.mnuEdit.Name = "mnuEdit"
         Me.mnuEdit.Size = New System.Drawing.Size(75, 20)
         Me.mnuEdit.Text = "Операции"
@@ -351,6 +352,13 @@ Partial Class frmReplays
         Me.mnuCopy.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
         Me.mnuCopy.Size = New System.Drawing.Size(190, 22)
         Me.mnuCopy.Text = "Скопировать"
+        '
+        'mnuPaste
+        '
+        Me.mnuPaste.Name = "mnuPaste"
+        Me.mnuPaste.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
+        Me.mnuPaste.Size = New System.Drawing.Size(190, 22)
+        Me.mnuPaste.Text = "Вставить"
         '
         'mnuDelete
         '
