@@ -1,0 +1,45 @@
+Imports System.Net
+Imports EvdeLix
+
+Public Class UpdaterTests
+    Private Shared Function Check() As String
+        Dim Updater As New frmUpdater
+        Updater.Show()
+        ReplayFile.WaitFor(Function() Updater.cmdDownload.Enabled, 10)
+        Check = Updater.lblStatus.Text & " " & Updater.lvInfo.Items(1).SubItems(1).Text
+        Updater.Close()
+    End Function
+
+    <Fact>
+    Public Sub ComparesTheServersVersionWithItsOwn()
+        Dim Folder As String = ReplayFile.NewFolder()
+        Dim VersionFile As String = Path.Combine(Folder, "EvdeLix .NET.txt")
+        File.WriteAllText(VersionFile, "last version is 1.4")
+        Dim Free As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        Free.Start()
+        Dim Port As Integer = CType(Free.LocalEndpoint, IPEndPoint).Port
+        Free.Stop()
+        Dim Server As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/UpdateServer/bin/UpdateServer.exe"))
+        Dim Stand_In As Process = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" {2}", Server, Folder, Port)) With {.UseShellExecute = False})
+        ' As http_proxy does for the program, the proxy hands the updater's requests to the stand-in.
+        WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", Port)
+        Try
+            Assert.True(ReplayFile.WaitFor(Function()
+                                               Try
+                                                   Using New Sockets.TcpClient("127.0.0.1", Port)
+                                                   End Using
+                                                   Return True
+                                               Catch ex As Sockets.SocketException
+                                                   Return False
+                                               End Try
+                                           End Function, 10))
+            Assert.Equal("Доступна новая версия 1.4", Check())
+            File.WriteAllText(VersionFile, "last version is 1.3")
+            Assert.Equal("Программа не нуждается в обновлении 1.3", Check())
+        Finally
+            Stand_In.Kill()
+        End Try
+        Stand_In.WaitForExit()
+        Assert.StartsWith("Файл версии не найден", Check())
+    End Sub
+End Class
