@@ -14,6 +14,7 @@ Public Class ReplayBrowserTests
     ''' </summary>
     Private Function OpenBrowser() As frmReplays
         EvdeLix.My.MyProject.Forms.frmMain.txtReplayDir.Text = Folder
+        EvdeLix.My.MyProject.Forms.frmReplays = Nothing
         Dim Browser As frmReplays = EvdeLix.My.MyProject.Forms.frmReplays
         Browser.Show()
         Return Browser
@@ -38,23 +39,33 @@ Public Class ReplayBrowserTests
     End Sub
 
     <Fact>
-    Public Sub RenamesInPlaceAndPastesCopiedReplaysIntoAnotherFolder()
-        Dim Other As String = ReplayFile.NewFolder()
-        EvdeLix.My.MySettings.Default.Autosave_Mask = "%mn% %gt%"
-        EvdeLix.My.MySettings.Default.MoveTo_UseAdvanced_Flag = True
-        EvdeLix.My.MySettings.Default.MoveTo_TheFolder_Path = Other
+    Public Sub RenamesDistributesAndPastesReplays()
+        Dim Sorted As String = ReplayFile.NewFolder(), Other As String = ReplayFile.NewFolder()
+        With EvdeLix.My.MySettings.Default
+            .Autosave_Mask = "%mn% %gt%"
+            .MoveTo_UseAdvanced_Flag = True
+            .MoveTo_TheFolder_Path = Sorted
+            .MoveTo_AdvFolders_Flag = True
+            .MoveTo_AdvFolders_Mask = "%gt%"
+        End With
         Dim Browser As frmReplays = OpenBrowser()
         Item(Browser, "Game one").Selected = True
         Browser.mnuRenameAutomatic.PerformClick()
         ' The browser's rename keeps the replay in its folder, whatever the move settings say.
         Assert.True(File.Exists(Path.Combine(Folder, "Alpine Assault 1v2.rep")))
         Assert.Equal("Alpine Assault 1v2", Browser.lvReplays.SelectedItems(0).Text)
+        ' Distributing moves it, into a folder named by the folder mask.
+        Browser.mnuAdvMove.PerformClick()
+        Assert.True(File.Exists(Path.Combine(Sorted, "1v2", "Alpine Assault 1v2.rep")))
+        Assert.Equal(Folder, Browser.tvFolders.SelectedNode.FullPath)
+        Assert.Equal({"Game two"}, Browser.lvReplays.Items.Cast(Of ListViewItem)().Select(Function(Row) Row.Text))
 
+        Item(Browser, "Game two").Selected = True
         Browser.mnuCopy.PerformClick()
         Browser.RefreshExplorer(Other)
         Browser.mnuPaste.PerformClick()
-        Assert.True(File.Exists(Path.Combine(Other, "Alpine Assault 1v2.rep")))
-        Assert.Equal({"Alpine Assault 1v2"}, Browser.lvReplays.Items.Cast(Of ListViewItem)().Select(Function(Row) Row.Text))
+        Assert.True(File.Exists(Path.Combine(Other, "Game two.rep")))
+        Assert.Equal({"Game two"}, Browser.lvReplays.Items.Cast(Of ListViewItem)().Select(Function(Row) Row.Text))
         Browser.Close()
     End Sub
 End Class
