@@ -226,8 +226,7 @@ Public Module ProgramEngine
             Config.MoveTo_TheFolder_Path = .txtMoveAfterSave.Text
             Config.MoveTo_AdvFolders_Mask = .txtMoveAfterSaveMask.Text
             If .chkRepFiles.Checked Then
-                ExtractIcon()
-                Config.RepFileAssociation = WriteRepAssociation(Application.ExecutablePath, Path.Combine(Application.StartupPath, "ReplayIcon.ico"))
+                Config.RepFileAssociation = WriteRepAssociation(Application.ExecutablePath, ExtractIcon())
             Else
                 Config.RepFileAssociation = ClearRepAssociation()
             End If
@@ -429,14 +428,15 @@ Public Module ProgramEngine
         ClanList = Split(My.Resources.ResourceManager.GetObject("ClanList"), vbCrLf)
     End Sub
 
-    Public Sub ExtractIcon()
+    Public Function ExtractIcon() As String
         ' Written only if absent, so an existing file is never replaced. IO errors propagate to
-        ' the caller.
+        ' the caller. The icon's path is returned.
         Dim iconpath As String = Path.Combine(Application.StartupPath, "ReplayIcon.ico")
         If Not File.Exists(iconpath) Then
             File.WriteAllBytes(iconpath, My.Resources.ReplayIcon)
         End If
-    End Sub
+        Return iconpath
+    End Function
 
     Public Sub DrawMainMenu(ByVal Graphics As Graphics)
         If frmMain Is Nothing Then Exit Sub

@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' The settings window. ProgramEngine fills and reads its controls; this file only joins them.
 ''' </summary>
@@ -148,7 +146,7 @@ Public Class frmMain
     Private Sub OpenFolder(ByVal FolderPath As String)
         ' A missing folder, or no file manager to open it, leaves nothing to show.
         Try
-            If Directory.Exists(FolderPath) Then OpenInShell(FolderPath)
+            OpenInShell(FolderPath)
         Catch ex As Exception
         End Try
     End Sub

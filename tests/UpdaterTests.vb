@@ -19,8 +19,8 @@ Public Class UpdaterTests
         Free.Start()
         Dim Port As Integer = CType(Free.LocalEndpoint, IPEndPoint).Port
         Free.Stop()
-        Dim Server As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/UpdateServer/bin/UpdateServer.exe"))
-        Dim Stand_In As Process = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" {2}", Server, Folder, Port)) With {.UseShellExecute = False})
+        Dim ServerProgram As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/UpdateServer/bin/UpdateServer.exe"))
+        Dim Server As Process = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" {2}", ServerProgram, Folder, Port)) With {.UseShellExecute = False})
         ' As http_proxy does for the program, the proxy hands the updater's requests to the stand-in.
         WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", Port)
         Try
@@ -37,9 +37,9 @@ Public Class UpdaterTests
             File.WriteAllText(VersionFile, "last version is 1.3")
             Assert.Equal("Программа не нуждается в обновлении 1.3", Check())
         Finally
-            Stand_In.Kill()
+            Server.Kill()
         End Try
-        Stand_In.WaitForExit()
+        Server.WaitForExit()
         Assert.StartsWith("Файл версии не найден", Check())
     End Sub
 End Class
