@@ -17,6 +17,7 @@ Public Class frmMain
 
     Private Sub frmMain_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         SaveSettings()
+        niTrayIcon.Visible = False
     End Sub
 
     Private Sub picMenu_Paint(sender As Object, e As PaintEventArgs) Handles picMenu.Paint
