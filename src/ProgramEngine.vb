@@ -63,7 +63,8 @@ Public Module ProgramEngine
     End Sub
 
     ''' <summary>
-    ''' Returns the text after the first "=" of the first line whose trimmed key equals Parameter.
+    ''' Returns the text after the first "=" of the first line in Section whose trimmed key equals
+    ''' Parameter.
     ''' Leading spaces are removed and trailing ones kept, so "Path = C:\x " gives "C:\x ". Any
     ''' exception yields DefaultValue.
     ''' </summary>
@@ -88,7 +89,7 @@ Public Module ProgramEngine
                     End If
                     ' InStr returns a 1-based position, or 0 when absent, so any nonzero value
                     ' counts as True.
-                    If InStr(Lines(i), "=") Then
+                    If iniSectionFounded AndAlso InStr(Lines(i), "=") Then
                         If Lines(i).Substring(0, Lines(i).IndexOf("=")).Trim = Parameter.Trim Then
                             Return LTrim(Lines(i).Substring(Lines(i).IndexOf("=") + 1))
                         End If
@@ -317,8 +318,9 @@ Public Module ProgramEngine
     End Sub
 
     Public Function ShowMessage(ByVal Text As String, ByVal Caption As String, ByVal DialogButtons As Windows.Forms.MessageBoxButtons, ByVal DialogIcon As Bitmap, Optional ByVal DialogSound As Stream = Nothing) As Windows.Forms.DialogResult
-        Dim d As New frmMsgBox(Text, Caption, DialogButtons, DialogIcon, DialogSound, True)
-        Return d.ShowDialog()
+        Using d As New frmMsgBox(Text, Caption, DialogButtons, DialogIcon, DialogSound, True)
+            Return d.ShowDialog()
+        End Using
     End Function
 
     Public Sub InitializeMenu()
@@ -451,7 +453,7 @@ Public Module ProgramEngine
                     BackRect = New RectangleF(0, i * MainMenu.ItemHeight, frmMain.picMenu.Width, MainMenu.ItemHeight)
                     If .Selected Then
                         Graphics.FillRectangle(.Settings.SelBackColor, BackRect)
-                        Graphics.FillRectangle(.Settings.IconColor, ReplayIcon)
+                        Graphics.FillRectangle(.Settings.SelIconColor, ReplayIcon)
                         Graphics.DrawString(.Text, .Settings.SelFont, .Settings.SelFontColor, .Settings.SelTab + .Settings.SelIconSize + 4, i * MainMenu.ItemHeight + (MainMenu.ItemHeight / 2) - Graphics.MeasureString(.Text, .Settings.SelFont).ToPointF.Y / 2)
                         ' If several items are selected, the last one drawn sets the title.
                         frmMain.lblCurrectMenuTitle.Text = .Text

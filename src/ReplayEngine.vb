@@ -41,13 +41,13 @@ Public Module ReplayEngine
         Return True
     End Function
     Public Function ClearRepAssociation() As Boolean
-        ' One Try covers all four deletions, so a missing key makes DeleteSubKeyTree throw and
-        ' stops the rest. The function returns False in every case.
+        ' A key that is already missing is skipped, so the rest are still deleted. The function
+        ' returns False in every case.
         Try
-            My.Computer.Registry.ClassesRoot.DeleteSubKeyTree(".rep")
-            My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("EvdeLix File Assoc")
-            My.Computer.Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\Classes\.rep")
-            My.Computer.Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\Classes\EvdeLix File Assoc")
+            My.Computer.Registry.ClassesRoot.DeleteSubKeyTree(".rep", False)
+            My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("EvdeLix File Assoc", False)
+            My.Computer.Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\Classes\.rep", False)
+            My.Computer.Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\Classes\EvdeLix File Assoc", False)
         Catch ex As Exception
         End Try
         SHChangeNotify(SHCNE_ASSOCCHANGED, SHCNF_IDLIST, 0, 0)
@@ -82,7 +82,7 @@ Public Module ReplayEngine
         Dim Second As Integer
         Second = Time.Seconds
         ' Hours come from TotalHours, so spans longer than a day are not cut at 24.
-        Hour = Time.TotalHours
+        Hour = Fix(Time.TotalHours)
         Minute = Time.Minutes
         Dim OutStr As String = ""
 
@@ -91,7 +91,7 @@ Public Module ReplayEngine
         Else
             Select Case Right(Hour.ToString(), 1)
                 Case 0
-                    OutStr &= ""
+                    OutStr &= If(Hour = 0, "", Hour & " часов, ")
                 Case 1
                     OutStr &= Hour & " час, "
                 Case 2, 3, 4
@@ -106,7 +106,7 @@ Public Module ReplayEngine
         Else
             Select Case Right(Minute.ToString(), 1)
                 Case 0
-                    OutStr &= ""
+                    OutStr &= If(Minute = 0, "", Minute & " минут, ")
                 Case 1
                     OutStr &= Minute & " минута, "
                 Case 2, 3, 4
@@ -251,13 +251,13 @@ Public Module ReplayEngine
 
             NewPath = GetUniqueFileName(NewPath, False)
 
-            ' If the move fails, the counter and LastRenamedReplay keep their old values, and that
-            ' older path is returned.
+            ' If the move fails, the counter and LastRenamedReplay keep their old values, and the
+            ' replay's own path is returned.
             File.Move(Path, NewPath)
             My.Settings.ReplaysRenamedCounter += 1
             My.Settings.LastRenamedReplay = NewPath
         Catch ex As Exception
-
+            Return Path
         End Try
         Return My.Settings.LastRenamedReplay
     End Function
@@ -500,7 +500,7 @@ Public Module ReplayEngine
         Dim Conv As String
         Dim GameInfo As New clsGameInfo
         Dim Offset As Long
-        Dim FileDate As Date = New Date(1970, 1, 1, 0, 0, 0).ToUniversalTime
+        Dim FileDate As Date = New Date(1970, 1, 1, 0, 0, 0, DateTimeKind.Utc)
         Dim Temp As String = ""
         Dim Temp1() As String
         Dim Temp2() As String
@@ -518,14 +518,14 @@ Public Module ReplayEngine
             For I = 9 To 6 Step -1
                 Conv &= If(Hex(ByteArray(I)).Length = 2, Hex(ByteArray(I)), "0" & Hex(ByteArray(I)))
             Next
-            GameInfo.StartTime = FileDate.AddSeconds(Val(Conv))
+            GameInfo.StartTime = FileDate.AddSeconds(Val(Conv)).ToLocalTime
 
             Conv = "&H"
             ' Bytes 10 to 13 hold the end time in the same layout as the start time.
             For II = 13 To 10 Step -1
                 Conv &= If(Hex(ByteArray(II)).Length = 2, Hex(ByteArray(II)), "0" & Hex(ByteArray(II)))
             Next
-            GameInfo.EndTime = FileDate.AddSeconds(Val(Conv))
+            GameInfo.EndTime = FileDate.AddSeconds(Val(Conv)).ToLocalTime
             Offset = 28
             ' The in-game name starts at byte 28 as two-byte characters. Only the low byte of each
             ' is kept, and reading stops at the first character whose low byte is zero.

@@ -78,7 +78,8 @@ Public Class frmInfo
     End Sub
     ''' <summary>
     ''' The first .rep file replaces this window's content unless CTRL is held; every other .rep
-    ''' file opens in its own window. An exception stops the remaining files with no message.
+    ''' file opens in its own window. An exception, such as a damaged replay, stops the remaining
+    ''' files with a message.
     ''' </summary>
     Private Sub frmInfo_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
         Try
@@ -100,7 +101,7 @@ Public Class frmInfo
                 End If
             Next
         Catch ex As Exception
-
+            ProgramEngine.ShowMessage("Файл реплея поврежден", "Ошибка извлечения информации", MessageBoxButtons.OK, My.Resources.Error_Mark, My.Resources.Error_Sound)
         End Try
     End Sub
 
@@ -140,6 +141,7 @@ Public Class frmInfo
                 Me.Close()
             End If
         Catch ex As Exception
+            ProgramEngine.ShowMessage("Не удалось удалить реплей. Причина:" & vbNewLine & ex.Message, "Ошибка удаления", MessageBoxButtons.OK, My.Resources.Error_Mark, My.Resources.Error_Sound)
         End Try
     End Sub
 

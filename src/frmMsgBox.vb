@@ -77,8 +77,10 @@ Public Class frmMsgBox
         MaxBox.Height = 1000
         ' Text wraps at 450 pixels wide, and 16 adds space under it. For text measured at 300 by
         ' 26, the label becomes 300 by 42 and the form below 412 by 116.
-        Me.lblText.Height = CInt(Me.CreateGraphics.MeasureString(Text, Me.lblText.Font, MaxBox).Height + 16)
-        Me.lblText.Width = CInt(Me.CreateGraphics.MeasureString(Text, Me.lblText.Font, MaxBox).Width)
+        Using Measure As Graphics = Me.CreateGraphics
+            Me.lblText.Height = CInt(Measure.MeasureString(Text, Me.lblText.Font, MaxBox).Height + 16)
+            Me.lblText.Width = CInt(Measure.MeasureString(Text, Me.lblText.Font, MaxBox).Width)
+        End Using
         ' The 74 leaves room for the button row and the window frame. The 80 is the label's left
         ' edge beside the icon and the 32 is the right margin.
         Me.Height = Me.lblText.Height + 74

@@ -26,12 +26,14 @@ Public Class frmPlayer
     ''' Closing the window also kills any running game.
     ''' </summary>
     Private Sub frmPlayer_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        CloseTheGame()
+        CloseTheGame(True)
     End Sub
 
     Private Sub frmReplayViewer_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         For I As Integer = 0 To Me.Height
-            e.Graphics.DrawLine(New Pen(Color.FromArgb(0, I, 50 + I)), 0, I, Me.Width, I)
+            Using LinePen As New Pen(Color.FromArgb(0, I, 50 + I))
+                e.Graphics.DrawLine(LinePen, 0, I, Me.Width, I)
+            End Using
         Next
     End Sub
     Private Sub PlayReplay(ByVal ReplaySrcPath As String)
@@ -71,7 +73,7 @@ Public Class frmPlayer
         'press ctrl, alt and X to close game
         If GetAsyncKeyState(Keys.X) And GetAsyncKeyState(Keys.ControlKey) And GetAsyncKeyState(Keys.Menu) And My.Settings.Player_UseCloseHotkey Then CloseTheGame()
     End Sub
-    Public Sub CloseTheGame()
+    Public Sub CloseTheGame(Optional ByVal Closing As Boolean = False)
         lblStatus.Text = "Closing the game"
         Try
             ' Both process names are killed, not just generals.
@@ -84,7 +86,8 @@ Public Class frmPlayer
                 proc.Dispose()
             Next
 
-            If My.Settings.Player_CloseAfterStop Then Me.Close()
+            ' A window that is already closing is not closed again.
+            If My.Settings.Player_CloseAfterStop And Not Closing Then Me.Close()
             lblStatus.Text = "Ready"
         Catch ex As Exception
             ShowMessage(ex.Message, "Closing game error", MessageBoxButtons.OK, My.Resources.Error_Mark, My.Resources.Error_Sound)
@@ -97,14 +100,16 @@ Public Class frmPlayer
         ' Darkens the button only when the press lands inside the circle. For a 48x48 image that
         ' circle has a radius of 24 around the centre.
         If (Math.Sqrt((e.X - sender.Width / 2) ^ 2 + (e.Y - sender.Height / 2) ^ 2)) <= (sender.Width + sender.Height) / 4 Then
-            Dim g As Graphics = sender.CreateGraphics
-            g.FillEllipse(New SolidBrush(Color.FromArgb(120, Color.Black)), New Rectangle(2, 0, sender.Width - 4, sender.Height - 2))
+            Using g As Graphics = sender.CreateGraphics, Shade As New SolidBrush(Color.FromArgb(120, Color.Black))
+                g.FillEllipse(Shade, New Rectangle(2, 0, sender.Width - 4, sender.Height - 2))
+            End Using
         End If
     End Sub
     Private Sub NiceButton_MouseEnter(ByVal sender As PictureBox, ByVal e As System.EventArgs) Handles picStop.MouseEnter, picPlay.MouseEnter, picInfo.MouseEnter
         sender.Refresh()
-        Dim g As Graphics = sender.CreateGraphics
-        g.FillEllipse(New SolidBrush(Color.FromArgb(80, Color.White)), New Rectangle(2, 0, sender.Width - 4, sender.Height - 2))
+        Using g As Graphics = sender.CreateGraphics, Shade As New SolidBrush(Color.FromArgb(80, Color.White))
+            g.FillEllipse(Shade, New Rectangle(2, 0, sender.Width - 4, sender.Height - 2))
+        End Using
     End Sub
     Private Sub NiceButton_MouseLeave(ByVal sender As PictureBox, ByVal e As System.EventArgs) Handles picStop.MouseLeave, picPlay.MouseLeave, picInfo.MouseLeave
         sender.Refresh()

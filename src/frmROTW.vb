@@ -61,7 +61,9 @@ Public Class frmROTW
 
         Dim TextFont As Font = New Font("Times New Roman", 12)
 
-        TextFont = New Font(TextFont.Name, 12, FontStyle.Regular)
+        Using FirstFont As Font = TextFont
+            TextFont = New Font(FirstFont.Name, 12, FontStyle.Regular)
+        End Using
         Dim CurrentDayFont As Font = TextFont
         CurrentDayFont = New Font(CurrentDayFont.Name, 12, FontStyle.Bold)
 
@@ -81,6 +83,8 @@ Public Class frmROTW
             Next
 
         End With
+        TextFont.Dispose()
+        CurrentDayFont.Dispose()
 
     End Sub
 

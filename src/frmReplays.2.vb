@@ -2,7 +2,8 @@ Partial Public Class frmReplays
     Inherits System.Windows.Forms.Form
 
     Private Sub frmReplays_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Save Replays State and Size
+        ' Save Replays State and Size; a minimized window keeps the ones saved before
+        If Me.WindowState = FormWindowState.Minimized Then Exit Sub
         My.Settings.ReplayViewer_State = Me.WindowState
         My.Settings.ReplayViewer_Size = Me.Size
     End Sub

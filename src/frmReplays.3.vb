@@ -235,8 +235,9 @@ Partial Public Class frmReplays
         RefactoryRootDirectories() ' добавляем новые корневые папки
 
         ' сначала обновляем корневые папки
-        Dim SerialFolders() As String = Split(Path, IO.Path.DirectorySeparatorChar) ' этот массив, состоящий из папок, позволяет отследить по пути цепочку папок, которые раскрывает после обновления. по сути, сюда входит каждый из членов пути, плюс не забываем о "\" в конце
-        ' Splitting "C:\a\b" gives {"C:", "a", "b"}, and "/a/b" {"", "a", "b"}; the drive node is keyed
+        Dim SerialFolders() As String = Split(Path.TrimEnd(IO.Path.DirectorySeparatorChar), IO.Path.DirectorySeparatorChar) ' этот массив, состоящий из папок, позволяет отследить по пути цепочку папок, которые раскрывает после обновления. по сути, сюда входит каждый из членов пути, без "\" в конце
+        ' Splitting "C:\a\b" gives {"C:", "a", "b"}, and "/a/b" {"", "a", "b"}, a trailing separator
+        ' left out, so a drive root gives its drive alone; the drive node is keyed
         ' by the path's root less "\", as RefactoryRootDirectories adds it.
         Dim CurrentPartFolderNode As TreeNode = Me.tvFolders.Nodes.Find(IO.Path.GetPathRoot(Path).Replace("\", ""), False)(0) 'это у нас тип переменная, которая в данный момент будет ссылаться на каждую из папок по очереди
 
@@ -250,6 +251,7 @@ Partial Public Class frmReplays
             End If
         Next
 
+        If SerialFolders.GetUpperBound(0) = 0 Then Me.tvFolders.SelectedNode = CurrentPartFolderNode : Exit Sub
         CurrentPartFolderNode.Nodes(CStr(SerialFolders(SerialFolders.GetUpperBound(0)))).EnsureVisible() 'выделяем и обеспечиваем видимость крайней раскрываемой
         ' Selecting the node raises AfterSelect, which refills the list unless IsWorking is True.
         Me.tvFolders.SelectedNode = CurrentPartFolderNode.Nodes(CStr(SerialFolders(SerialFolders.GetUpperBound(0))))
@@ -264,6 +266,13 @@ Partial Public Class frmReplays
         ' expand sign.
         For Each ChildNode As TreeNode In e.Node.Nodes ' ходим по дочерним нодам в этой папке
             Try
+                If Not IO.Directory.Exists(ChildNode.FullPath) Then
+                    ChildNode.Remove() 'это для того, что если при перечеркивании дочерины нужно проверять каждый из них на существование ^^
+                    ' Leaving right after Remove avoids continuing the For Each over a collection
+                    ' that has just changed.
+                    Exit For
+                End If
+
                 Dim Directories() As String = IO.Directory.GetDirectories(ChildNode.FullPath, "*", IO.SearchOption.TopDirectoryOnly) 'получаем список дочерних папок
                 ' теперь создаем недостающие. важно заметить, что после операции вокруг нода с раскрывающейся папкой будет появляться интенсивная пунктирная рамка. не напрягаемся)
                 For O = 0 To Directories.GetUpperBound(0)
@@ -271,13 +280,6 @@ Partial Public Class frmReplays
                         ChildNode.Nodes.Add(IO.Path.GetFileName(Directories(O)), IO.Path.GetFileName(Directories(O)))
                     End If
                 Next
-
-                If Not IO.Directory.Exists(ChildNode.FullPath) Then
-                    ChildNode.Remove() 'это для того, что если при перечеркивании дочерины нужно проверять каждый из них на существование ^^
-                    ' Leaving right after Remove avoids continuing the For Each over a collection
-                    ' that has just changed.
-                    Exit Sub
-                End If
 
             Catch ex As Exception
                 ' Folders that cannot be listed stay in the tree, marked dark red with a tooltip.
@@ -517,8 +519,8 @@ Partial Public Class frmReplays
 
             ' The item's Text still holds the old name at this point, so it gives the current file
             ' path.
-            Dim CurrentReplayPath As String = IO.Path.Combine(Me.tvFolders.SelectedNode.FullPath, Me.lvReplays.Items.Item(e.Item).Text & ".rep")
-            Dim NewReplayName As String = IO.Path.Combine(Me.tvFolders.SelectedNode.FullPath, e.Label & ".rep")
+            Dim CurrentReplayPath As String = IO.Path.Combine(Me.tvFolders.SelectedNode.FullPath & "\", Me.lvReplays.Items.Item(e.Item).Text & ".rep")
+            Dim NewReplayName As String = IO.Path.Combine(Me.tvFolders.SelectedNode.FullPath & "\", e.Label & ".rep")
             IO.File.Move(CurrentReplayPath, NewReplayName)
         Catch ex As Exception
             e.CancelEdit = True
@@ -611,6 +613,8 @@ Partial Public Class frmReplays
         RenamingInProgess = True
         For I = 0 To Me.lvReplays.SelectedItems.Count - 1
             RenameSelectedReplay(Me.lvReplays.SelectedItems(I))
+            ' A failed rename refreshes the list, which leaves nothing selected.
+            If Me.lvReplays.SelectedItems.Count <= I Then Exit For
             'перемещение прогрессбара
             With Me.tsProgressBar
                 ' For example, the 2nd of 8 selected replays gives 25.
@@ -637,7 +641,7 @@ Partial Public Class frmReplays
     Public Sub RenameSelectedReplay(ByVal ReplayViewItem As ListViewItem)
         If ReplayViewItem Is Nothing Then Exit Sub
         Try
-            Dim CurrentFilePath As String = IO.Path.Combine(Me.tvFolders.SelectedNode.FullPath, ReplayViewItem.Text & ".rep")
+            Dim CurrentFilePath As String = IO.Path.Combine(Me.tvFolders.SelectedNode.FullPath & "\", ReplayViewItem.Text & ".rep")
 
             Dim ReplayInfo As clsGameInfo = ReplayEngine.ParseReplay(CurrentFilePath)
             ' A replay whose file name already equals the generated name is left alone.
@@ -667,9 +671,9 @@ Partial Public Class frmReplays
             Me.SaveFileDialog.InitialDirectory = tvFolders.SelectedNode.FullPath
             If SaveFileDialog.ShowDialog = DialogResult.Cancel Then Exit Sub
 
-            If SaveFileDialog.FileName = lvReplays.SelectedItems(0).Text & ".rep" Then Exit Sub 'чтобы не тормошить сразу, если переименовал под таким же названи
+            If SaveFileDialog.FileName = IO.Path.Combine(tvFolders.SelectedNode.FullPath, lvReplays.SelectedItems(0).Text & ".rep") Then Exit Sub 'чтобы не тормошить сразу, если переименовал под таким же названи
 
-            IO.File.Move(IO.Path.Combine(tvFolders.SelectedNode.FullPath, Me.lvReplays.SelectedItems.Item(0).Text & ".rep"), SaveFileDialog.FileName)
+            IO.File.Move(IO.Path.Combine(tvFolders.SelectedNode.FullPath & "\", Me.lvReplays.SelectedItems.Item(0).Text & ".rep"), SaveFileDialog.FileName)
 
             ' A replay moved into another folder no longer belongs in this list and is removed.
             ' One kept in the same folder just gets its new name.
@@ -679,6 +683,7 @@ Partial Public Class frmReplays
                 lvReplays.SelectedItems(0).Remove()
             End If
         Catch ex As Exception
+            ProgramEngine.ShowMessage("Не удалось переименовать реплей. Причина:" & vbNewLine & ex.Message, "Ошибка переименования", MessageBoxButtons.OK, My.Resources.Error_Mark, My.Resources.Error_Sound)
             Exit Sub
         End Try
 

@@ -200,7 +200,7 @@ Partial Public Class frmReplays
                 ' Each file has its own Try, so one failure does not stop the rest. The item stays
                 ' in the list when its delete throws.
                 Try
-                    IO.File.Delete(Path.Combine(tvFolders.SelectedNode.FullPath, DeleteList.Text & ".rep"))
+                    IO.File.Delete(Path.Combine(tvFolders.SelectedNode.FullPath & "\", DeleteList.Text & ".rep"))
                     DeleteList.Remove()
                 Catch ex As Exception
 
@@ -212,8 +212,9 @@ Partial Public Class frmReplays
     Private Sub mnuPaste_Click(sender As Object, e As EventArgs) Handles mnuPaste.Click
         Dim Files As Specialized.StringCollection
         Dim TargetFolder As String
+        Dim Copied As Integer
 
-' The copy restarts from the first file on every Retry until it succeeds or the user cancels.
+' Every Retry goes on from the first file not yet copied, until it succeeds or the user cancels.
 Retry:
         Try
             'Get the files to be pasted
@@ -223,10 +224,11 @@ Retry:
             TargetFolder = tvFolders.SelectedNode.FullPath
 
             'And copy the files
-            For Each fName As String In Files
+            For Each fName As String In Files.Cast(Of String).Skip(Copied)
                 ' Copy does not overwrite, so a file name already in the target folder throws and
                 ' leads to the retry prompt.
-                IO.File.Copy(fName, Path.Combine(TargetFolder, Path.GetFileName(fName)))
+                IO.File.Copy(fName, Path.Combine(TargetFolder & "\", Path.GetFileName(fName)))
+                Copied += 1
             Next
 
             'Обновляем содержимое правой части экрана
@@ -243,7 +245,7 @@ Retry:
         If lvReplays.SelectedItems.Count <> 1 Then Exit Sub
 
         'Запускаем его
-        ReplayEngine.PlayReplay(Path.Combine(tvFolders.SelectedNode.FullPath, lvReplays.SelectedItems(0).Text & ".rep"))
+        ReplayEngine.PlayReplay(Path.Combine(tvFolders.SelectedNode.FullPath & "\", lvReplays.SelectedItems(0).Text & ".rep"))
 
     End Sub
 
@@ -256,7 +258,7 @@ Retry:
         If RenamingInProgess Or (lvReplays.SelectedItems.Count = 0) Then Exit Sub
 
         For Each Replay As ListViewItem In lvReplays.SelectedItems
-            Dim ReplayFullPath As String = Path.Combine(tvFolders.SelectedNode.FullPath, Replay.Text & ".rep")
+            Dim ReplayFullPath As String = Path.Combine(tvFolders.SelectedNode.FullPath & "\", Replay.Text & ".rep")
 
             'Показываем инфу по файлу
             ReplayEngine.ShowReplayInfo(ReplayFullPath)
@@ -296,7 +298,7 @@ Rescan:
 
             For Each Replay As ListViewItem In lvReplays.SelectedItems
 
-                Dim ReplayFullPath As String = Path.Combine(CurrentCatalog, Replay.Text & ".rep")
+                Dim ReplayFullPath As String = Path.Combine(CurrentCatalog & "\", Replay.Text & ".rep")
 
                 'Расфасовываем повтор
                 RenameReplay(ReplayFullPath, ParseReplay(ReplayFullPath), False)

@@ -23,6 +23,8 @@ Public Class frmUpdater
                 Using stream As Stream = myResponse.GetResponseStream
                     ' Read the bytes in responseStream and copy them to content.  
                     Me.DownloadedFile = Me.GetBytesFromStream(stream)
+                    ' A server that sends no Content-Length (-1) ends the file by closing the stream.
+                    If Me.FullSize = -1 Then Me.FullSize = Me.Downloaded
                     HTTPStatus = "Downloaded"
                 End Using
             End Using
@@ -104,7 +106,7 @@ SaveFromTemp:
     End Sub
     Private Sub VersionFileDownloaded(ByVal FileData As String)
         ' Alias filedata = last version is X.X
-        If FileData.Substring(0, 16) = "last version is " Then
+        If FileData.StartsWith("last version is ") Then
             ' тогда нормально. Если не нормально, выполняем действия
             Dim VerS As String = FileData.Substring(16, FileData.Length - 16)
             Me.lvInfo.Items(1).SubItems(1).Text = VerS
@@ -136,7 +138,7 @@ SaveFromTemp:
 
     Private Sub tmrAction_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrAction.Tick
         Dim fn As String
-        If Me.State = "Downloading" And FullSize <> 0 Then
+        If Me.State = "Downloading" And FullSize > 0 Then
             ' Меняем прогресс
             Me.lblStatus.Text = "Загрузка файла — " & Downloaded & " из " & FullSize & " байт"
             Me.pbProgress.Value = CInt(Downloaded / FullSize * 1000)

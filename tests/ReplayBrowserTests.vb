@@ -35,6 +35,8 @@ Public Class ReplayBrowserTests
         Assert.Equal({"[Clan1]Alpha", "Bravo", "Easy Bot"}, Browser.lvPlayers.Items.Cast(Of ListViewItem)().Select(Function(Row) Row.SubItems(1).Text))
         Assert.Equal("1v2", Browser.tsLabelGameType.Text)
         Assert.Equal("Время игры: 12 минут, 34 секунды", Browser.tsLabelGameTime.Text)
+        Browser.RefreshExplorer(Folder & Path.DirectorySeparatorChar)
+        Assert.Equal(Folder, Browser.tvFolders.SelectedNode.FullPath)
         Browser.Close()
     End Sub
 

@@ -53,6 +53,14 @@ Public Class ReplayRulesTests
             Assert.Equal(1, .Team)
         End With
         Assert.False(Game.Players(3).IsActive)
+        ' The times are seconds since 1970 in UTC, shown in the machine's time zone.
+        Dim Zone As String = Environment.GetEnvironmentVariable("TZ")
+        Environment.SetEnvironmentVariable("TZ", "Asia/Tokyo") : TimeZoneInfo.ClearCachedData()
+        Try
+            Assert.Equal(New DateTime(2026, 3, 10, 21, 0, 0), ReplayEngine.ParseReplay(ReplayFile.Write(Folder, "t.rep")).StartTime)
+        Finally
+            Environment.SetEnvironmentVariable("TZ", Zone) : TimeZoneInfo.ClearCachedData()
+        End Try
     End Sub
 
     <Fact>
@@ -122,6 +130,9 @@ Public Class ReplayRulesTests
         Assert.Equal("11 часов, 12 минут, 0 секунд", ReplayEngine.GetFullTime(New TimeSpan(11, 12, 0)))
         Assert.Equal("22 минуты, 15 секунд", ReplayEngine.GetFullTime(New TimeSpan(0, 22, 15)))
         Assert.Equal("25 часов, 3 секунды", ReplayEngine.GetFullTime(New TimeSpan(1, 1, 0, 3)))
+        Assert.Equal("45 минут, 0 секунд", ReplayEngine.GetFullTime(New TimeSpan(0, 45, 0)))
+        Assert.Equal("1 час, 40 минут, 5 секунд", ReplayEngine.GetFullTime(New TimeSpan(1, 40, 5)))
+        Assert.Equal("30 часов, 0 секунд", ReplayEngine.GetFullTime(New TimeSpan(1, 6, 0, 0)))
     End Sub
 
     <Fact>
@@ -134,6 +145,15 @@ Public Class ReplayRulesTests
         Assert.Equal(Path.Combine(Folder, "Game [1].rep"), ReplayEngine.GetUniqueFileName(Game, False))
         Directory.CreateDirectory(Path.Combine(Folder, "New"))
         Assert.Equal(Path.Combine(Folder, "New [0]"), ReplayEngine.GetUniqueFileName(Path.Combine(Folder, "New"), True))
+    End Sub
+
+    <Fact>
+    Public Sub RenameReplayGivesWhereTheReplayIsNow()
+        Dim Game As clsGameInfo = ReplayEngine.ParseReplay(ReplayFile.Write(Folder, "m.rep"))
+        EvdeLix.My.MySettings.Default.Autosave_Mask = "%mn%"
+        Assert.Equal(Path.Combine(Folder, "Alpine Assault.rep"), ReplayEngine.RenameReplay(Path.Combine(Folder, "m.rep"), Game, True))
+        ' A move that fails leaves the replay where it was.
+        Assert.Equal(Path.Combine(Folder, "gone.rep"), ReplayEngine.RenameReplay(Path.Combine(Folder, "gone.rep"), Game, True))
     End Sub
 
     <Fact>

@@ -36,10 +36,28 @@ Public Class UpdaterTests
             Assert.Equal("Доступна новая версия 1.4", Check())
             File.WriteAllText(VersionFile, "last version is 1.3")
             Assert.Equal("Программа не нуждается в обновлении 1.3", Check())
+            File.WriteAllText(VersionFile, "none")
+            Assert.StartsWith("Файл версии не найден", Check())
         Finally
             Server.Kill()
         End Try
         Server.WaitForExit()
         Assert.StartsWith("Файл версии не найден", Check())
+
+        ' A server may send the file with no Content-Length, ending it by closing the connection.
+        Dim Bare As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        Bare.Start()
+        WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", CType(Bare.LocalEndpoint, IPEndPoint).Port)
+        Dim Answer As New Threading.Thread(Sub()
+                                               Using Client As Sockets.TcpClient = Bare.AcceptTcpClient(), Stream As Sockets.NetworkStream = Client.GetStream()
+                                                   Dim Request(4095) As Byte
+                                                   Stream.Read(Request, 0, Request.Length)
+                                                   Dim Reply() As Byte = Text.Encoding.ASCII.GetBytes("HTTP/1.0 200 OK" & vbCrLf & vbCrLf & "last version is 1.4")
+                                                   Stream.Write(Reply, 0, Reply.Length)
+                                               End Using
+                                           End Sub)
+        Answer.Start()
+        Assert.Equal("Доступна новая версия 1.4", Check())
+        Bare.Stop()
     End Sub
 End Class
