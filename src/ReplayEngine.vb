@@ -171,7 +171,7 @@ Public Module ReplayEngine
     ''' original name each time, so numbers never stack.
     ''' </summary>
     Public Function GetUniqueFileName(ByVal Path As String, ByVal IsDirectory As Boolean) As String
-        Dim Div As Integer = 0
+        Dim SuffixNumber As Integer = 0
         Dim TempPath As String = Path
         If If(IsDirectory, Directory.Exists(Path), File.Exists(Path)) Then
             Dim DirectoryName As String = IO.Path.GetDirectoryName(Path)
@@ -179,10 +179,10 @@ Public Module ReplayEngine
             Dim NewFileName As String
             Do
                 NewFileName = IO.Path.GetFileNameWithoutExtension(Path)
-                NewFileName = NewFileName & " [" & Div.ToString() & "]"
+                NewFileName = NewFileName & " [" & SuffixNumber.ToString() & "]"
                 NewFileName = NewFileName & Ext
                 TempPath = IO.Path.Combine(DirectoryName, NewFileName)
-                Div += 1
+                SuffixNumber += 1
             Loop While If(IsDirectory, Directory.Exists(TempPath), File.Exists(TempPath))
         End If
 
@@ -197,11 +197,6 @@ Public Module ReplayEngine
         Try
             Dim NewPath As String
             NewPath = GenerateReplayName(GameInfo, ProgramEngine.GetRenamingRules, My.Settings.Autosave_Mask)
-            Dim NewPathIndex As Long = 0
-
-            Dim TempDir As String
-            TempDir = IO.Path.GetTempPath
-
             Dim I As Long
             ' Removing invalid file-name characters also removes "\" and "/". The mask alone
             ' therefore cannot create subfolders; folders come only from the move settings below.
@@ -227,14 +222,14 @@ Public Module ReplayEngine
                     Rules.ReplaceSpaceWithPlus = False
                     Rules.TagOfClan = False
 
-                    Dim FolderN As String = GenerateReplayName(GameInfo, Rules, Mask)
+                    Dim FolderName As String = GenerateReplayName(GameInfo, Rules, Mask)
                     ' GenerateReplayName always appends ".rep", so those four characters are
                     ' removed to get a folder name.
-                    FolderN = FolderN.Substring(0, FolderN.Length - 4)
+                    FolderName = FolderName.Substring(0, FolderName.Length - 4)
                     Try
-                        FolderN = IO.Path.Combine(My.Settings.MoveTo_TheFolder_Path, FolderN)
-                        Directory.CreateDirectory(FolderN)
-                        NewPath = IO.Path.Combine(FolderN, NewPath)
+                        FolderName = IO.Path.Combine(My.Settings.MoveTo_TheFolder_Path, FolderName)
+                        Directory.CreateDirectory(FolderName)
+                        NewPath = IO.Path.Combine(FolderName, NewPath)
                     Catch ex As Exception
                         ' If the folder cannot be built or created, the replay goes straight into
                         ' the target folder.
@@ -270,14 +265,14 @@ Public Module ReplayEngine
     Public Function GetGameType(ByVal Players() As clsPlayer) As String
         Dim Index As Long
         Dim Teams(3) As Long
-        Dim Lopatnik As Long
+        Dim TeamlessPlayers As Long
         Dim TeamIndex As Long
         Dim Index1 As Long
-        Dim ComparedString As String = ""
+        Dim LineUp As String = ""
         For Index = 0 To 7
             If Players(Index).IsActive And Players(Index).Faction <> "Observer" And Players(Index).Faction <> "Наблюдатель" Then
                 If Players(Index).Team = -1 Then
-                    Lopatnik += 1
+                    TeamlessPlayers += 1
                 Else
                     ' Team numbers other than -1 must be 0 to 3, the bounds of Teams.
                     Teams(Players(Index).Team) += 1
@@ -285,19 +280,19 @@ Public Module ReplayEngine
             End If
         Next
         Array.Sort(Teams)
-        For Index1 = 1 To Lopatnik
-            ComparedString &= "v1"
+        For Index1 = 1 To TeamlessPlayers
+            LineUp &= "v1"
         Next
 
         For TeamIndex = 0 To 3
             If Teams(TeamIndex) > 0 Then
-                ComparedString &= "v" & Teams(TeamIndex)
+                LineUp &= "v" & Teams(TeamIndex)
             End If
         Next
-        If ComparedString = "" Then ComparedString = "v0"
+        If LineUp = "" Then LineUp = "v0"
         ' Every part starts with "v", so the first character is dropped. "v0" makes an empty
         ' line-up read "0".
-        Return ComparedString.Substring(1)
+        Return LineUp.Substring(1)
     End Function
     ''' <summary>
     ''' Spells digits in English: "2 vs 2" becomes "Two vs Two". Team sizes come from eight slots,
@@ -354,14 +349,14 @@ Public Module ReplayEngine
         Dim NewPath As String
         NewPath = RenameMask
 
-        Dim PlayerCount As Long
-        Dim IsFirstPlayer As Boolean = False
+        Dim SlotIndex As Long
+        Dim HasPreviousPlayer As Boolean = False
 
         Dim Team As Long
         Dim Team_Vs_Team As String = ""
-        Dim LastPlayer As Long
-        Dim PlayerString As String
-        Dim LastPlayerIndex As String = ""
+        Dim LastTeam As Long
+        Dim TeamSlots As String
+        Dim LastPlayerName As String = ""
         Dim IsPlayersInTeams As Boolean
 
         IsPlayersInTeams = IsEveryOneHasAClan(GameInfo.Players)
@@ -371,32 +366,32 @@ Public Module ReplayEngine
         ' vs C".
         With RenameRules
             If .PlayersNicks Then
-                LastPlayer = -1
+                LastTeam = -1
                 For Team = -1 To 3
-                    PlayerString = GetPlayersAtTeam(GameInfo.Players, Team)
-                    For PlayerCount = 0 To PlayerString.Length - 1
-                        With GameInfo.Players(Val(PlayerString.Substring(PlayerCount, 1)))
+                    TeamSlots = GetPlayersAtTeam(GameInfo.Players, Team)
+                    For SlotIndex = 0 To TeamSlots.Length - 1
+                        With GameInfo.Players(Val(TeamSlots.Substring(SlotIndex, 1)))
                             ' Clan-only mode applies only when every player carries a tag. Within
                             ' a team, consecutive players with the same tag print it once, so two
                             ' "AA" players against "BB" give "AA vs BB".
                             If (RenameRules.OnlyClanTag And IsPlayersInTeams) Then
-                                If LastPlayer = Team And Team >= 0 Then
-                                    If LastPlayerIndex <> .ClanTag Then
-                                        If IsFirstPlayer Then _
+                                If LastTeam = Team And Team >= 0 Then
+                                    If LastPlayerName <> .ClanTag Then
+                                        If HasPreviousPlayer Then _
                                             Team_Vs_Team &= _
                                             If(RenameRules.ReplaceSpaceWithPlus, "+", " ")
                                         Team_Vs_Team &= .ClanTag
                                     End If
                                 Else
-                                    If IsFirstPlayer Then _
+                                    If HasPreviousPlayer Then _
                                         Team_Vs_Team &= " vs "
                                     Team_Vs_Team &= .ClanTag
                                 End If
-                                IsFirstPlayer = True
-                                LastPlayerIndex = .ClanTag : LastPlayer = Team
+                                HasPreviousPlayer = True
+                                LastPlayerName = .ClanTag : LastTeam = Team
                             Else
-                                If IsFirstPlayer Then
-                                    If LastPlayer = Team And Team >= 0 Then
+                                If HasPreviousPlayer Then
+                                    If LastTeam = Team And Team >= 0 Then
                                         Team_Vs_Team &= _
                                           If(RenameRules.ReplaceSpaceWithPlus, "+", " ")
                                     Else
@@ -411,21 +406,21 @@ Public Module ReplayEngine
                                 If RenameRules.Factions Then
                                     Team_Vs_Team &= "(" & .Faction & ")"
                                 End If
-                                LastPlayer = Team
-                                IsFirstPlayer = True
-                                LastPlayerIndex = .ClanTag & .Nick
+                                LastTeam = Team
+                                HasPreviousPlayer = True
+                                LastPlayerName = .ClanTag & .Nick
                             End If
                         End With
                     Next
                 Next
             ElseIf Not .PlayersNicks And .Factions Then
-                LastPlayer = -1
+                LastTeam = -1
                 For Team = -1 To 3
-                    PlayerString = GetPlayersAtTeam(GameInfo.Players, Team)
-                    For PlayerCount = 0 To PlayerString.Length - 1
-                        With GameInfo.Players(Val(PlayerString.Substring(PlayerCount, 1)))
-                            If IsFirstPlayer Then
-                                If LastPlayer = Team And Team >= 0 Then
+                    TeamSlots = GetPlayersAtTeam(GameInfo.Players, Team)
+                    For SlotIndex = 0 To TeamSlots.Length - 1
+                        With GameInfo.Players(Val(TeamSlots.Substring(SlotIndex, 1)))
+                            If HasPreviousPlayer Then
+                                If LastTeam = Team And Team >= 0 Then
                                     Team_Vs_Team &= _
                                       If(RenameRules.ReplaceSpaceWithPlus, "+", " ")
                                 Else
@@ -433,9 +428,9 @@ Public Module ReplayEngine
                                 End If
                             End If
                             Team_Vs_Team &= .Faction
-                            LastPlayer = Team
-                            IsFirstPlayer = True
-                            LastPlayerIndex = .ClanTag & .Nick
+                            LastTeam = Team
+                            HasPreviousPlayer = True
+                            LastPlayerName = .ClanTag & .Nick
                         End With
                     Next
                 Next
@@ -482,13 +477,13 @@ Public Module ReplayEngine
 
             ' In .NET date formats, "/" becomes the current culture's date separator, and MMMM
             ' becomes the month name in that culture.
-            Dim DateSTring As String = If(.FullMonthName, "dd MMMM yyyy", "dd/MM/yyyy")
+            Dim DateFormat As String = If(.FullMonthName, "dd MMMM yyyy", "dd/MM/yyyy")
             If .DayOfWeek Then
-                DateSTring = DateSTring.Replace("dd", "dddd dd")
+                DateFormat = DateFormat.Replace("dd", "dddd dd")
             End If
 
-            NewPath = NewPath.Replace("%gamedate%", Format(GameInfo.EndTime, DateSTring))
-            NewPath = NewPath.Replace("%gd%", Format(GameInfo.EndTime, DateSTring))
+            NewPath = NewPath.Replace("%gamedate%", Format(GameInfo.EndTime, DateFormat))
+            NewPath = NewPath.Replace("%gd%", Format(GameInfo.EndTime, DateFormat))
         End With
         ' The result always ends in ".rep", which RenameReplay relies on when it cuts the
         ' extension off folder names. An empty result falls back to "AutosavedReplay".
@@ -497,72 +492,72 @@ Public Module ReplayEngine
     Public Function ParseReplay(ByVal Path As String) As clsGameInfo
         Dim StartTime As Date = Now
         Dim ByteArray() As Byte
-        Dim Conv As String
+        Dim HexSeconds As String
         Dim GameInfo As New clsGameInfo
         Dim Offset As Long
         Dim FileDate As Date = New Date(1970, 1, 1, 0, 0, 0, DateTimeKind.Utc)
-        Dim Temp As String = ""
-        Dim Temp1() As String
-        Dim Temp2() As String
-        Dim Temp3 As String
+        Dim Text As String = ""
+        Dim Fields() As String
+        Dim Parts() As String
+        Dim ClanTag As String
         Dim Index As Long
         Dim I As SByte
         Dim II As SByte
         Try
             ByteArray = System.IO.File.ReadAllBytes(Path)
-            Conv = "&H"
+            HexSeconds = "&H"
             ' Bytes 6 to 9 hold the start time as a little-endian count of seconds since 1970.
             ' Reading them from 9 down to 6 builds a big-endian hex literal, with each byte padded
             ' to two digits. For example, bytes 3C 00 00 00 give "&H0000003C", which is 60
             ' seconds.
             For I = 9 To 6 Step -1
-                Conv &= If(Hex(ByteArray(I)).Length = 2, Hex(ByteArray(I)), "0" & Hex(ByteArray(I)))
+                HexSeconds &= If(Hex(ByteArray(I)).Length = 2, Hex(ByteArray(I)), "0" & Hex(ByteArray(I)))
             Next
-            GameInfo.StartTime = FileDate.AddSeconds(Val(Conv)).ToLocalTime
+            GameInfo.StartTime = FileDate.AddSeconds(Val(HexSeconds)).ToLocalTime
 
-            Conv = "&H"
+            HexSeconds = "&H"
             ' Bytes 10 to 13 hold the end time in the same layout as the start time.
             For II = 13 To 10 Step -1
-                Conv &= If(Hex(ByteArray(II)).Length = 2, Hex(ByteArray(II)), "0" & Hex(ByteArray(II)))
+                HexSeconds &= If(Hex(ByteArray(II)).Length = 2, Hex(ByteArray(II)), "0" & Hex(ByteArray(II)))
             Next
-            GameInfo.EndTime = FileDate.AddSeconds(Val(Conv)).ToLocalTime
+            GameInfo.EndTime = FileDate.AddSeconds(Val(HexSeconds)).ToLocalTime
             Offset = 28
             ' The in-game name starts at byte 28 as two-byte characters. Only the low byte of each
             ' is kept, and reading stops at the first character whose low byte is zero.
             Do
-                Temp &= CChar(Chr(ByteArray(Offset)))
+                Text &= Chr(ByteArray(Offset))
                 Offset += 2
             Loop Until ByteArray(Offset) = 0
 
-            GameInfo.IngameName = Temp
-            Temp = ""
+            GameInfo.IngameName = Text
+            Text = ""
             ' Skips the 18 bytes between the in-game name's terminator and the patch string.
             Offset += 18
 
             Do
-                Temp &= CChar(Chr(ByteArray(Offset)))
+                Text &= Chr(ByteArray(Offset))
                 Offset += 2
             Loop Until ByteArray(Offset) = 0
-            GameInfo.Patch = Temp
+            GameInfo.Patch = Text
             ' Steps over the patch string's two-byte terminator before reading the patch date,
             ' which is stored the same way.
             Offset += 2
-            Temp = ""
+            Text = ""
             Do
-                Temp &= CChar(Chr(ByteArray(Offset)))
+                Text &= Chr(ByteArray(Offset))
                 Offset += 2
             Loop Until ByteArray(Offset) = 0
-            GameInfo.PatchDate = Temp
+            GameInfo.PatchDate = Text
             ' The text that follows is single-byte. Everything up to and including the first ";"
-            ' is skipped, so Temp starts with the map path.
+            ' is skipped, so Text starts with the map path.
             Do
                 Offset += 1
                 If Chr(ByteArray(Offset)) = ";" Then Exit Do
             Loop
-            Temp = ""
+            Text = ""
             Offset += 1
             Do
-                Temp &= CChar(Chr(ByteArray(Offset)))
+                Text &= Chr(ByteArray(Offset))
                 Offset += 1
             Loop Until ByteArray(Offset) = 0
             ' The recorder index is the single character right after the settings text's zero
@@ -573,30 +568,30 @@ Public Module ReplayEngine
                 ' Fields are read by position: 0 is the map path, then 1 MC, 2 MS, 3 SD, 5 SR, 6
                 ' SC and 8 S. Each checked key must match, or the whole parse returns Nothing.
                 ' Slots 4 and 7 are not read.
-                Temp1 = Split(Temp, ";")
-                Temp2 = Split(Temp1(0), "/")
-                .Map.Name = RaiseFirstChar(Temp2(UBound(Temp2)))
+                Fields = Split(Text, ";")
+                Parts = Split(Fields(0), "/")
+                .Map.Name = RaiseFirstChar(Parts(UBound(Parts)))
                 ' Drops a trailing "zh" so the name can match the resource names and the
                 ' GetMapMaxPlayers keys. Both look the name up without spaces and in lower case.
                 If (.Map.Name.Length > 2 AndAlso Right(.Map.Name, 2) = "zh") Then _
                     .Map.Name = .Map.Name.Substring(0, .Map.Name.Length - 2)
                 .Map.IsOfficial = (Not My.Resources.ResourceManager.GetObject(.Map.Name.Replace(" ", "").ToLower()) Is Nothing)
 
-                Temp2 = Split(Temp1(1), "=")
-                If Temp2(0) <> "MC" Then Throw New Exception()
-                .Map.CRC32 = CLng(Val("&H" & Temp2(1)))
+                Parts = Split(Fields(1), "=")
+                If Parts(0) <> "MC" Then Throw New Exception()
+                .Map.CRC32 = CLng(Val("&H" & Parts(1)))
 
-                Temp2 = Split(Temp1(2), "=")
-                If Temp2(0) <> "MS" Then Throw New Exception()
-                .Map.Size = CLng(Temp2(1))
+                Parts = Split(Fields(2), "=")
+                If Parts(0) <> "MS" Then Throw New Exception()
+                .Map.Size = CLng(Parts(1))
 
-                Temp2 = Split(Temp1(3), "=")
-                If Temp2(0) <> "SD" Then Throw New Exception()
-                .RecorderSystemUptime = CLng(Temp2(1))
+                Parts = Split(Fields(3), "=")
+                If Parts(0) <> "SD" Then Throw New Exception()
+                .RecorderSystemUptime = CLng(Parts(1))
 
-                Temp2 = Split(Temp1(5), "=")
-                If Temp2(0) <> "SR" Then Throw New Exception()
-                Select Case Temp2(1)
+                Parts = Split(Fields(5), "=")
+                If Parts(0) <> "SR" Then Throw New Exception()
+                Select Case Parts(1)
                     Case "0" : .GameMode = "Online/DC"
                     Case "1" : .GameMode = "LAN"
                     Case Else : .GameMode = "Unknown"
@@ -605,56 +600,56 @@ Public Module ReplayEngine
                 ' still override it with Hamachi or Local, and the last such slot wins.
                 If .Map.CRC32 = 0 Then .GameMode = "Quickmatch"
 
-                Temp2 = Split(Temp1(6), "=")
-                If Temp2(0) <> "SC" Then Throw New Exception()
-                .Map.StartingCash = CLng(Temp2(1))
+                Parts = Split(Fields(6), "=")
+                If Parts(0) <> "SC" Then Throw New Exception()
+                .Map.StartingCash = CLng(Parts(1))
 
                 ' The player list may itself contain "=". Every piece after the key is joined back
                 ' into element 1 (without the "=" signs), and the array is trimmed to key and
                 ' value.
-                Temp2 = Split(Temp1(8), "=")
-                For Index = 2 To Temp2.GetUpperBound(0)
-                    Temp2(1) &= Temp2(Index)
+                Parts = Split(Fields(8), "=")
+                For Index = 2 To Parts.GetUpperBound(0)
+                    Parts(1) &= Parts(Index)
                 Next
-                ReDim Preserve Temp2(1)
+                ReDim Preserve Parts(1)
 
-                If Temp2(0) <> "S" Then Throw New Exception()
+                If Parts(0) <> "S" Then Throw New Exception()
 
-                Temp1 = Split(Temp2(1), ":")
+                Fields = Split(Parts(1), ":")
                 ' The list ends with ":", so the last split element is empty and skipped. Human
                 ' slots are "H" plus the nick, then a hex IP and port, with color at 4, faction at
                 ' 5 and team at 7. Computer slots are "C" plus a difficulty letter, with color at
                 ' 1, faction at 2 and team at 4. Any other slot is marked inactive.
-                For Index = 0 To UBound(Temp1) - 1
+                For Index = 0 To UBound(Fields) - 1
                     .Players(Index).IsActive = True
 
-                    Temp2 = Split(Temp1(Index), ",")
+                    Parts = Split(Fields(Index), ",")
 
-                    .Players(Index).IsHuman = (Left(Temp2(0), 1) = "H")
-                    If Left(Temp2(0), 1) = "H" Then
-                        .Players(Index).Nick = Right(Temp2(0), Temp2(0).Length - 1)
+                    .Players(Index).IsHuman = (Left(Parts(0), 1) = "H")
+                    If Left(Parts(0), 1) = "H" Then
+                        .Players(Index).Nick = Right(Parts(0), Parts(0).Length - 1)
                         .Players(Index).Nick = DeleteNickDefect(.Players(Index).Nick)
-                        Temp3 = DetectClanTag(.Players(Index).Nick)
-                        If Temp3 <> "" Then
-                            .Players(Index).ClanTag = Temp3
+                        ClanTag = DetectClanTag(.Players(Index).Nick)
+                        If ClanTag <> "" Then
+                            .Players(Index).ClanTag = ClanTag
                             ' The tag is cut from the nick, so the two are stored apart and
                             ' GenerateReplayName can print either one.
-                            .Players(Index).Nick = .Players(Index).Nick.Substring(Temp3.Length)
+                            .Players(Index).Nick = .Players(Index).Nick.Substring(ClanTag.Length)
                         End If
-                        .Players(Index).IP = GetIPFromRepHEX(Temp2(1))
+                        .Players(Index).IP = GetIPFromRepHEX(Parts(1))
                         If .Players(Index).IP.Length > 2 AndAlso .Players(Index).IP.Substring(0, 2) = "5." Then .GameMode = "Hamachi"
                         If .Players(Index).IP = "127.0.0.1" Then .GameMode = "Local"
-                        .Players(Index).Port = Val(Temp2(2))
-                        .Players(Index).Color = GetColorByIndex(CInt(Temp2(4)))
-                        .Players(Index).Faction = GetFactionByIndex(CInt(Temp2(5)))
-                        .Players(Index).Team = Temp2(7)
-                    ElseIf Left(Temp2(0), 1) = "C" Then
-                        .Players(Index).Nick = GetBotName(Right(Temp2(0), 1))
+                        .Players(Index).Port = Val(Parts(2))
+                        .Players(Index).Color = GetColorByIndex(CInt(Parts(4)))
+                        .Players(Index).Faction = GetFactionByIndex(CInt(Parts(5)))
+                        .Players(Index).Team = Parts(7)
+                    ElseIf Left(Parts(0), 1) = "C" Then
+                        .Players(Index).Nick = GetBotName(Right(Parts(0), 1))
                         .Players(Index).IP = "127.0.0.1"
                         .Players(Index).Port = 8088
-                        .Players(Index).Color = GetColorByIndex(CInt(Temp2(1)))
-                        .Players(Index).Faction = GetFactionByIndex(CInt(Temp2(2)))
-                        .Players(Index).Team = Temp2(4)
+                        .Players(Index).Color = GetColorByIndex(CInt(Parts(1)))
+                        .Players(Index).Faction = GetFactionByIndex(CInt(Parts(2)))
+                        .Players(Index).Team = Parts(4)
                     Else
                         .Players(Index).IsActive = False
                     End If
@@ -753,8 +748,8 @@ Public Module ReplayEngine
     ''' Returns the short codes that GetFullFaction expands. -2 already gives the full "Observer",
     ''' which GetFullFaction passes through unchanged.
     ''' </summary>
-    Public Function GetFactionByIndex(ByVal ColorIndex As Integer) As String
-        Select Case ColorIndex
+    Public Function GetFactionByIndex(ByVal FactionIndex As Integer) As String
+        Select Case FactionIndex
             Case -2 : Return "Observer"
             Case -1 : Return "Rnd"
             Case 0 : Return "Obs"
@@ -868,8 +863,7 @@ Public Module ReplayEngine
         Dim ReplayBytes() As Byte
         Try
             ReplayBytes = System.IO.File.ReadAllBytes(ReplayPath)
-            Dim LastIndex As Object
-            LastIndex = ReplayBytes.GetUpperBound(0)
+            Dim LastIndex As Integer = ReplayBytes.GetUpperBound(0)
             ' Files under seven bytes are rejected, so the three-byte tail check stays inside the
             ' array.
             If LastIndex < 6 Then
