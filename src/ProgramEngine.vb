@@ -442,24 +442,24 @@ Public Module ProgramEngine
 
     Public Sub DrawMainMenu(ByVal Graphics As Graphics)
         If frmMain Is Nothing Then Exit Sub
-        Dim ReplayIcon, BackRect As RectangleF
+        Dim ItemIcon, BackRect As RectangleF
         With Graphics
             .SmoothingMode = SmoothingMode.AntiAlias
             For i = 0 To MainMenu.Items.Count - 1
                 With MainMenu.Items(i)
                     ' Example for child row 2 (Tab 20, IconSize 4, height 15): the square is (18,
                     ' 35.5, 4, 4) and the text starts at x = 28.
-                    ReplayIcon = New RectangleF(.Settings.Tab - (.Settings.IconSize / 2), i * MainMenu.ItemHeight + MainMenu.ItemHeight / 2 - .Settings.IconSize / 2, .Settings.IconSize, .Settings.IconSize)
+                    ItemIcon = New RectangleF(.Settings.Tab - (.Settings.IconSize / 2), i * MainMenu.ItemHeight + MainMenu.ItemHeight / 2 - .Settings.IconSize / 2, .Settings.IconSize, .Settings.IconSize)
                     BackRect = New RectangleF(0, i * MainMenu.ItemHeight, frmMain.picMenu.Width, MainMenu.ItemHeight)
                     If .Selected Then
                         Graphics.FillRectangle(.Settings.SelBackColor, BackRect)
-                        Graphics.FillRectangle(.Settings.SelIconColor, ReplayIcon)
+                        Graphics.FillRectangle(.Settings.SelIconColor, ItemIcon)
                         Graphics.DrawString(.Text, .Settings.SelFont, .Settings.SelFontColor, .Settings.SelTab + .Settings.SelIconSize + 4, i * MainMenu.ItemHeight + (MainMenu.ItemHeight / 2) - Graphics.MeasureString(.Text, .Settings.SelFont).ToPointF.Y / 2)
                         ' If several items are selected, the last one drawn sets the title.
                         frmMain.lblCurrectMenuTitle.Text = .Text
                     Else
                         Graphics.FillRectangle(.Settings.BackColor, BackRect)
-                        Graphics.FillRectangle(.Settings.IconColor, ReplayIcon)
+                        Graphics.FillRectangle(.Settings.IconColor, ItemIcon)
                         Graphics.DrawString(.Text, .Settings.Font, .Settings.FontColor, .Settings.Tab + .Settings.IconSize + 4, i * MainMenu.ItemHeight + (MainMenu.ItemHeight / 2) - Graphics.MeasureString(.Text, .Settings.Font).ToPointF.Y / 2)
                     End If
                 End With
@@ -473,33 +473,33 @@ Public Module ProgramEngine
         Dim rpl As clsGameInfo
         ' The temporary name is a random file name in the same folder, so the move below is a
         ' rename on the same volume.
-        Dim aReplay As String = Path.Combine(My.Settings.ReplaysFolderPath, Path.GetFileNameWithoutExtension(String.Format("{0}.rep", Path.GetRandomFileName)))
-        Dim dReplay As String = Path.Combine(My.Settings.ReplaysFolderPath, DefaultReplayName)
+        Dim TempReplay As String = Path.Combine(My.Settings.ReplaysFolderPath, Path.GetFileNameWithoutExtension(String.Format("{0}.rep", Path.GetRandomFileName)))
+        Dim DefaultReplay As String = Path.Combine(My.Settings.ReplaysFolderPath, DefaultReplayName)
         Try
-            If Not File.Exists(dReplay) Then Exit Sub
+            If Not File.Exists(DefaultReplay) Then Exit Sub
             If My.Settings.Hotkey_Flag Then
                 If GetAsyncKeyState(Val(My.Settings.Hotkey_TheHotkey)) = 0 Then Exit Sub
                 ' Each modifier state must match exactly. With only Ctrl configured, pressing
                 ' Ctrl+Shift+key does nothing.
-                If Not My.Settings.Hotkey_Control = (GetAsyncKeyState(17) <> 0) Then Exit Sub
-                If Not My.Settings.Hotkey_Shift = (GetAsyncKeyState(16) <> 0) Then Exit Sub
-                If Not My.Settings.Hotkey_Alt = (GetAsyncKeyState(18) <> 0) Then Exit Sub
+                If Not My.Settings.Hotkey_Control = (GetAsyncKeyState(Keys.ControlKey) <> 0) Then Exit Sub
+                If Not My.Settings.Hotkey_Shift = (GetAsyncKeyState(Keys.ShiftKey) <> 0) Then Exit Sub
+                If Not My.Settings.Hotkey_Alt = (GetAsyncKeyState(Keys.Menu) <> 0) Then Exit Sub
             End If
             ' The size limit is skipped only in hotkey mode with Autosave_EvenIfSize set. Example:
             ' a limit of 30 means 30720 bytes, so a 20000-byte replay is left in place.
-            If (Not My.Settings.Hotkey_Flag OrElse Not My.Settings.Autosave_EvenIfSize) And (My.Settings.Autosave_SizeCheck And New FileInfo(dReplay).Length < My.Settings.MinimumReplaySizeToSave * 1024) Then Exit Sub
+            If (Not My.Settings.Hotkey_Flag OrElse Not My.Settings.Autosave_EvenIfSize) And (My.Settings.Autosave_SizeCheck And New FileInfo(DefaultReplay).Length < My.Settings.MinimumReplaySizeToSave * 1024) Then Exit Sub
             ' After the move the default name is gone, so later ticks exit at the existence check
             ' until a new replay appears.
-            File.Move(dReplay, aReplay)
+            File.Move(DefaultReplay, TempReplay)
         Catch ex As Exception
             ' A locked or unreadable replay stays under the default name and is retried on the
             ' next tick.
             Exit Sub
         End Try
-        rpl = ParseReplay(aReplay)
+        rpl = ParseReplay(TempReplay)
         ' If parsing fails, the file keeps its random temporary name.
         If rpl Is Nothing Then Exit Sub
-        My.Settings.LastRenamedReplay = RenameReplay(aReplay, rpl, False)
+        My.Settings.LastRenamedReplay = RenameReplay(TempReplay, rpl, False)
         If My.Settings.CopyPath_Flag Then
             If My.Settings.CopyPath_CopyText_Flag Then
                 Clipboard.SetText(My.Settings.LastRenamedReplay)
@@ -517,17 +517,17 @@ Public Module ProgramEngine
     End Sub
 
     Public Sub RunFileRenaming()
-        Dim sReplays As String
+        Dim ReplayPath As String
         Dim rpl As clsGameInfo
         Try
             ' Entries are taken from the front and removed before parsing. An exception ends the
             ' loop and leaves the remaining entries queued.
             If My.Application.ReplaysToRename.Count = 0 Then Exit Sub
             Do
-1:              sReplays = My.Application.ReplaysToRename.Item(0)
+                ReplayPath = My.Application.ReplaysToRename.Item(0)
                 My.Application.ReplaysToRename.RemoveAt(0)
-                rpl = ParseReplay(sReplays)
-                RenameReplay(sReplays, rpl, True)
+                rpl = ParseReplay(ReplayPath)
+                RenameReplay(ReplayPath, rpl, True)
                 ' DoEvents can let handlers add entries while this runs. The Loop While re-check
                 ' picks those entries up.
                 Application.DoEvents()

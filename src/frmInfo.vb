@@ -95,8 +95,8 @@ Public Class frmInfo
                     If CTRLState = False And Count = 1 Then
                         FillInfo(ReplayEngine.ParseReplay(DropPaths(i)), DropPaths(i))
                     Else
-                        Dim QuickInfox As New frmInfo(ReplayEngine.ParseReplay(DropPaths(i)), DropPaths(i))
-                        QuickInfox.Show()
+                        Dim QuickInfo As New frmInfo(ReplayEngine.ParseReplay(DropPaths(i)), DropPaths(i))
+                        QuickInfo.Show()
                     End If
                 End If
             Next
@@ -106,12 +106,11 @@ Public Class frmInfo
     End Sub
 
     Private Sub frmInfo_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragOver
-        ' CTRL held shows Copy (1), otherwise Move (2), matching the new-window choice in
-        ' DragDrop.
-        e.Effect = If(e.KeyState And 8, 1, 2)
+        ' CTRL held shows Copy, otherwise Move, matching the new-window choice in DragDrop.
+        e.Effect = If(e.KeyState And 8, DragDropEffects.Copy, DragDropEffects.Move)
     End Sub
 
-    Private Sub frmReplayInfo_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmInfo_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
     End Sub
 

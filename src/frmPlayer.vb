@@ -29,7 +29,7 @@ Public Class frmPlayer
         CloseTheGame(True)
     End Sub
 
-    Private Sub frmReplayViewer_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+    Private Sub frmPlayer_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         For I As Integer = 0 To Me.Height
             Using LinePen As New Pen(Color.FromArgb(0, I, 50 + I))
                 e.Graphics.DrawLine(LinePen, 0, I, Me.Width, I)
@@ -129,7 +129,7 @@ Public Class frmPlayer
         End If
     End Sub
 
-    Private Sub frmReplayPlayer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPlayer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' e is passed as Nothing, which is fine because NiceButton_Click never reads e.
         If My.Settings.Player_StartPlayImmediatly Then NiceButton_Click(picPlay, Nothing)
     End Sub

@@ -19,26 +19,26 @@ Public Class frmROTW
         'Добавляем локальные сетевые игры в список повторов
 
         'FendaVo
-        Dim GroupOne As ListViewGroup = Me.lvReplays.Groups.Add("FendaVo", "Повторы FendaVo")
+        Dim Group As ListViewGroup = Me.lvReplays.Groups.Add("FendaVo", "Повторы FendaVo")
         ' Each group is added once by key. Items get the same texts in both groups, so only the
         ' group tells them apart.
         Dim NewItem As ListViewItem
 
         NewItem = Me.lvReplays.Items.Add("Game1")
-        NewItem.Group = GroupOne
+        NewItem.Group = Group
         NewItem = Me.lvReplays.Items.Add("Game2")
-        NewItem.Group = GroupOne
+        NewItem.Group = Group
         NewItem = Me.lvReplays.Items.Add("Game3")
-        NewItem.Group = GroupOne
+        NewItem.Group = Group
 
-        GroupOne = Me.lvReplays.Groups.Add("Stormrider", "Повторы Stormrider")
+        Group = Me.lvReplays.Groups.Add("Stormrider", "Повторы Stormrider")
 
         NewItem = Me.lvReplays.Items.Add("Game1")
-        NewItem.Group = GroupOne
+        NewItem.Group = Group
         NewItem = Me.lvReplays.Items.Add("Game2")
-        NewItem.Group = GroupOne
+        NewItem.Group = Group
         NewItem = Me.lvReplays.Items.Add("Game3")
-        NewItem.Group = GroupOne
+        NewItem.Group = Group
 
     End Sub
 

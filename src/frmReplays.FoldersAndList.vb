@@ -1,7 +1,7 @@
 Partial Public Class frmReplays
     Inherits System.Windows.Forms.Form
 
-    Private Sub RefactoryRootDirectories()
+    Private Sub AddRootDirectories()
         Dim Root() As IO.DriveInfo = IO.DriveInfo.GetDrives
 
         For I = 0 To UBound(Root)
@@ -55,7 +55,7 @@ Partial Public Class frmReplays
 
     Public Sub FillTheListView(ByVal FolderPath As String)
         ' AfterSelect skips refilling while this is True, so selection changes made during the
-        ' fill do not start a nested fill. It must be reset at label 1 on every path.
+        ' fill do not start a nested fill. It must be reset at ResetWorking on every path.
         IsWorking = True ' чтобы не дергало при переименовании папки
 
         Dim ReplaysCount As Long = 0 'Счетчик файлов реплеев
@@ -91,7 +91,7 @@ Partial Public Class frmReplays
                 ' An unreadable folder jumps straight to the reset of IsWorking and leaves the
                 ' list empty. Skipping that reset would stop every later folder selection from
                 ' refilling the list.
-                GoTo 1
+                GoTo ResetWorking
             End Try
 
             ' пошел перебор файлов реплеев в поисках незакомментированных массивов
@@ -138,7 +138,8 @@ Partial Public Class frmReplays
             TryRefreshToDefault()
         End Try
 
-1:      IsWorking = False
+ResetWorking:
+        IsWorking = False
 
         ' The progress bar is cleared when the fill ends, whichever path was taken.
         With Me.tsProgressBar
@@ -213,7 +214,7 @@ Partial Public Class frmReplays
         End If
     End Sub
 
-    Private Sub stTableNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsTableNew.Click
+    Private Sub tsTableNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsTableNew.Click
         SetView("Details")
     End Sub
 
@@ -232,29 +233,29 @@ Partial Public Class frmReplays
     Public Sub RefreshExplorer(ByVal Path As String)
         ' Drives attached since the last call are added first so the Find below can locate the
         ' path's drive. The first path segment must match a drive node key, or the Find throws.
-        RefactoryRootDirectories() ' добавляем новые корневые папки
+        AddRootDirectories() ' добавляем новые корневые папки
 
         ' сначала обновляем корневые папки
         Dim SerialFolders() As String = Split(Path.TrimEnd(IO.Path.DirectorySeparatorChar), IO.Path.DirectorySeparatorChar) ' этот массив, состоящий из папок, позволяет отследить по пути цепочку папок, которые раскрывает после обновления. по сути, сюда входит каждый из членов пути, без "\" в конце
         ' Splitting "C:\a\b" gives {"C:", "a", "b"}, and "/a/b" {"", "a", "b"}, a trailing separator
         ' left out, so a drive root gives its drive alone; the drive node is keyed
-        ' by the path's root less "\", as RefactoryRootDirectories adds it.
+        ' by the path's root less "\", as AddRootDirectories adds it.
         Dim CurrentPartFolderNode As TreeNode = Me.tvFolders.Nodes.Find(IO.Path.GetPathRoot(Path).Replace("\", ""), False)(0) 'это у нас тип переменная, которая в данный момент будет ссылаться на каждую из папок по очереди
 
         For I = 1 To SerialFolders.GetUpperBound(0) - 1 'этим циклом обновляем все дочерние папки до параноидальной последней
             If CurrentPartFolderNode.Nodes(SerialFolders(I)) Is Nothing Then
                 CurrentPartFolderNode.Nodes.Add(SerialFolders(I), SerialFolders(I))
             End If
-            CurrentPartFolderNode = CurrentPartFolderNode.Nodes(CStr(SerialFolders(I)))
+            CurrentPartFolderNode = CurrentPartFolderNode.Nodes(SerialFolders(I))
             If CurrentPartFolderNode.Nodes(SerialFolders(I + 1)) Is Nothing Then
                 CurrentPartFolderNode.Nodes.Add(SerialFolders(I + 1), SerialFolders(I + 1))
             End If
         Next
 
         If SerialFolders.GetUpperBound(0) = 0 Then Me.tvFolders.SelectedNode = CurrentPartFolderNode : Exit Sub
-        CurrentPartFolderNode.Nodes(CStr(SerialFolders(SerialFolders.GetUpperBound(0)))).EnsureVisible() 'выделяем и обеспечиваем видимость крайней раскрываемой
+        CurrentPartFolderNode.Nodes(SerialFolders(SerialFolders.GetUpperBound(0))).EnsureVisible() 'выделяем и обеспечиваем видимость крайней раскрываемой
         ' Selecting the node raises AfterSelect, which refills the list unless IsWorking is True.
-        Me.tvFolders.SelectedNode = CurrentPartFolderNode.Nodes(CStr(SerialFolders(SerialFolders.GetUpperBound(0))))
+        Me.tvFolders.SelectedNode = CurrentPartFolderNode.Nodes(SerialFolders(SerialFolders.GetUpperBound(0)))
     End Sub
 
     ' обновляем папку перед раскрытием. т.е. если у нее полностью сменили список поддиректорий, то..
@@ -295,17 +296,17 @@ Partial Public Class frmReplays
             ' e.Label is Nothing when the edit ends without a change. ToLower then throws, and the
             ' Catch cancels the edit.
             If Not (e.Node.Parent Is Nothing) Then
-                Dim SomeNode As TreeNode = e.Node.Parent.FirstNode
-                Do Until SomeNode Is Nothing
+                Dim SiblingNode As TreeNode = e.Node.Parent.FirstNode
+                Do Until SiblingNode Is Nothing
                     ' Sibling names are compared case-insensitively, and the edited node itself is
                     ' among them with its old text. A name matching an existing folder apart from
                     ' case is therefore refused, and editing restarts.
-                    If SomeNode.Text.ToLower = e.Label.ToLower.Trim Then
+                    If SiblingNode.Text.ToLower = e.Label.ToLower.Trim Then
                         e.CancelEdit = True
                         e.Node.BeginEdit()
                         Exit Sub
                     End If
-                    SomeNode = SomeNode.NextNode
+                    SiblingNode = SiblingNode.NextNode
                 Loop
             End If
 
@@ -425,9 +426,9 @@ Partial Public Class frmReplays
             Try
                 Dim PicPath As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\Command and Conquer Generals Zero Hour Data\Maps\" & gameinfo.Map.Name & "\" & gameinfo.Map.Name & ".tga"
 
-                Dim NM As New Bitmap(PicPath) 'лотим нельзя так просто
+                Dim MapBitmap As New Bitmap(PicPath) 'лотим нельзя так просто
 
-                Me.picMapImage.Image = Image.FromHbitmap(NM.GetHbitmap)
+                Me.picMapImage.Image = Image.FromHbitmap(MapBitmap.GetHbitmap)
             Catch ex As Exception
                 Me.picMapImage.Image = Me.picMapImage.ErrorImage
             End Try
@@ -436,26 +437,26 @@ Partial Public Class frmReplays
         End If
 
         lvPlayers.Items.Clear() ' очищаем список игроков, дабы включить в него
-        Dim Lholder As ListViewItem
+        Dim PlayerItem As ListViewItem
         ' There are eight player slots. A slot with no nick becomes a ":пусто:" placeholder row,
         ' and an inactive player with a nick gets no row at all.
         For I As SByte = 0 To 7 ' это константа
-            With gameinfo.Players(CInt(I)) ' this тут ставится, чтобы каждый раз (8+ Х) раз ^^ gameinfo.Players(I). чаще не писать. то же самое, что and
+            With gameinfo.Players(I) ' this тут ставится, чтобы каждый раз (8+ Х) раз ^^ gameinfo.Players(I). чаще не писать. то же самое, что and
                 If Not gameinfo.Players(I).Nick Is Nothing Then ' проверка на NULL nick
                     If .IsActive Then  'проверка на бездельников
-                        Lholder = lvPlayers.Items.Add(If(.IsHuman, "Человек", "Бот")) 'пунктик в таблице игроков
+                        PlayerItem = lvPlayers.Items.Add(If(.IsHuman, "Человек", "Бот")) 'пунктик в таблице игроков
                         ' Team is zero-based, so team 0 is shown as "Команда 1". A negative team
                         ' means no team.
-                        Lholder.SubItems.AddRange(New String() {.ClanTag & .Nick, ReplayEngine.GetFullFaction(.Faction), ReplayEngine.GetColorName(.Color), If(.Team >= 0, "Команда " & (.Team + 1).ToString, "Нет команды"), "[" & .IP & "] : " & .Port}) 'подэлементик
+                        PlayerItem.SubItems.AddRange(New String() {.ClanTag & .Nick, ReplayEngine.GetFullFaction(.Faction), ReplayEngine.GetColorName(.Color), If(.Team >= 0, "Команда " & (.Team + 1).ToString, "Нет команды"), "[" & .IP & "] : " & .Port}) 'подэлементик
                         ' Without turning this off the list view draws subitems with the item's
                         ' colors and font, and the per-column colors below would not show.
-                        Lholder.UseItemStyleForSubItems = False
-                        Lholder.SubItems(1).ForeColor = .Color
-                        Lholder.SubItems(3).ForeColor = .Color
-                        Lholder.SubItems(3).Font = New Font(Lholder.Font, FontStyle.Bold) 'меняем шрифт для команд на решительно ^^
+                        PlayerItem.UseItemStyleForSubItems = False
+                        PlayerItem.SubItems(1).ForeColor = .Color
+                        PlayerItem.SubItems(3).ForeColor = .Color
+                        PlayerItem.SubItems(3).Font = New Font(PlayerItem.Font, FontStyle.Bold) 'меняем шрифт для команд на решительно ^^
                     End If
                 Else
-                    Lholder = lvPlayers.Items.Add(":пусто:")
+                    PlayerItem = lvPlayers.Items.Add(":пусто:")
                 End If
             End With
         Next
@@ -468,15 +469,15 @@ Partial Public Class frmReplays
 
             lvPlayers.Items(I).Remove()
         Next
-        Dim SomeBool As Boolean
-        ' Walks downward so removing a row never shifts rows not yet visited. SomeBool turns on at
-        ' the recorder's slot, so only empty slots at or below it are counted.
+        Dim RecorderPassed As Boolean
+        ' Walks downward so removing a row never shifts rows not yet visited. RecorderPassed turns on
+        ' at the recorder's slot, so only empty slots at or below it are counted.
         For I As SByte = lvPlayers.Items.Count - 1 To 0 Step -1
-            If I = gameinfo.RecorderIndex Then SomeBool = True
+            If I = gameinfo.RecorderIndex Then RecorderPassed = True
 
             If lvPlayers.Items(I).Text = ":пусто:" Then
                 'доступ к свойству IsActive не нужен, т.к. здесь только неактивные игроки
-                If SomeBool Then EmptySlotsCounter += 1
+                If RecorderPassed Then EmptySlotsCounter += 1
                 lvPlayers.Items(I).Remove()
             End If
         Next

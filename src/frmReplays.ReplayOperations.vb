@@ -17,18 +17,18 @@ Partial Public Class frmReplays
     Private Sub mnuCopy_Click(sender As Object, e As EventArgs) Handles mnuContextCopy.Click, mnuCopy.Click
         Try
             'Copy files to the clipboard
-            Dim RFileList As New Specialized.StringCollection
+            Dim ReplayFiles As New Specialized.StringCollection
 
-            For Each i As ListViewItem In lvReplays.SelectedItems
+            For Each Replay As ListViewItem In lvReplays.SelectedItems
                 ' The list shows names without the extension, so ".rep" is added back. The tree
                 ' node's FullPath is used directly as the folder path. If no folder is selected,
                 ' the exception is swallowed and nothing is copied.
-                RFileList.Add(IO.Path.Combine(tvFolders.SelectedNode.FullPath, i.Text) & ".rep")
+                ReplayFiles.Add(IO.Path.Combine(tvFolders.SelectedNode.FullPath, Replay.Text) & ".rep")
             Next
 
             ' SetFileDropList throws on an empty list, so with nothing selected the clipboard
             ' keeps its old contents.
-            Clipboard.SetFileDropList(RFileList)
+            Clipboard.SetFileDropList(ReplayFiles)
 
         Catch ex As Exception
 
@@ -45,18 +45,18 @@ Partial Public Class frmReplays
         If lvPlayers.SelectedItems.Count = 0 Then Exit Sub
 
         Try
-            Dim NeedIP As String = lvPlayers.SelectedItems(0).SubItems(5).Text.Substring(1, lvPlayers.SelectedItems(0).SubItems(5).Text.LastIndexOf("]") - 1)
+            Dim PlayerIP As String = lvPlayers.SelectedItems(0).SubItems(5).Text.Substring(1, lvPlayers.SelectedItems(0).SubItems(5).Text.LastIndexOf("]") - 1)
 
             ' These checks compare text prefixes only, so any address starting with "5" gets this
             ' prompt. Each check warns on its own and stops only if the user answers No. An
             ' address shorter than three characters throws in the next check and ends the lookup.
-            If (NeedIP.Substring(0, 1) = "5") AndAlso (ShowMessage("IP-адрес проверяемого игрока (" & NeedIP & ") очень похож на локальный IP-адрес сетей хамачи (hamachi.cc) и, по сути, не может быть пробит." & vbCrLf & vbCrLf & "Желаете все равно продолжить?", "Предупреждение", MessageBoxButtons.YesNo, My.Resources.Question_Mark, My.Resources.Notify_Sound) = Windows.Forms.DialogResult.No) Then Exit Sub
-            If (NeedIP.Substring(0, 3) = "192") AndAlso (ShowMessage("IP-адрес проверяемого игрока (" & NeedIP & ") очень похож на стандартный IP-адрес локальных сетей операционных систем Unix/Windows и, по сути, не может быть пробит." & vbCrLf & vbCrLf & "Желаете все равно продолжить?", "Предупреждение", MessageBoxButtons.YesNo, My.Resources.Question_Mark, My.Resources.Notify_Sound) = Windows.Forms.DialogResult.No) Then Exit Sub
-            If (NeedIP = "127.0.0.1") AndAlso (ShowMessage("IP-адрес проверяемого игрока (127.0.0.1) есть локальный IP-адрес одного комьютера и, по сути, не может быть пробит." & vbCrLf & vbCrLf & "Желаете все равно продолжить?", "Предупреждение", MessageBoxButtons.YesNo, My.Resources.Question_Mark, My.Resources.Notify_Sound) = Windows.Forms.DialogResult.No) Then Exit Sub
+            If (PlayerIP.Substring(0, 1) = "5") AndAlso (ShowMessage("IP-адрес проверяемого игрока (" & PlayerIP & ") очень похож на локальный IP-адрес сетей хамачи (hamachi.cc) и, по сути, не может быть пробит." & vbCrLf & vbCrLf & "Желаете все равно продолжить?", "Предупреждение", MessageBoxButtons.YesNo, My.Resources.Question_Mark, My.Resources.Notify_Sound) = Windows.Forms.DialogResult.No) Then Exit Sub
+            If (PlayerIP.Substring(0, 3) = "192") AndAlso (ShowMessage("IP-адрес проверяемого игрока (" & PlayerIP & ") очень похож на стандартный IP-адрес локальных сетей операционных систем Unix/Windows и, по сути, не может быть пробит." & vbCrLf & vbCrLf & "Желаете все равно продолжить?", "Предупреждение", MessageBoxButtons.YesNo, My.Resources.Question_Mark, My.Resources.Notify_Sound) = Windows.Forms.DialogResult.No) Then Exit Sub
+            If (PlayerIP = "127.0.0.1") AndAlso (ShowMessage("IP-адрес проверяемого игрока (127.0.0.1) есть локальный IP-адрес одного комьютера и, по сути, не может быть пробит." & vbCrLf & vbCrLf & "Желаете все равно продолжить?", "Предупреждение", MessageBoxButtons.YesNo, My.Resources.Question_Mark, My.Resources.Notify_Sound) = Windows.Forms.DialogResult.No) Then Exit Sub
 
             ' The address is appended to the query string as is. The URL opens through the shell
             ' in the default browser.
-            OpenInShell("http://www.db.ripe.net/whois?searchtext=" & NeedIP)
+            OpenInShell("http://www.db.ripe.net/whois?searchtext=" & PlayerIP)
 
         Catch ex As Exception
 
@@ -196,12 +196,12 @@ Partial Public Class frmReplays
     Private Sub mnuDelete_Click(sender As Object, e As EventArgs) Handles mnuContextDelete.Click, mnuDelete.Click
         If ShowMessage("Вы действительно хотите удалить " & If(lvReplays.SelectedItems.Count = 1, "этот реплей?", "эти реплеи?" & vbCrLf & "(" & lvReplays.SelectedItems.Count & " шт.)"), "Подтверждение удаления", MessageBoxButtons.YesNo, My.Resources.Waste, My.Resources.Notify_Sound) = Windows.Forms.DialogResult.Yes Then
             'Удаляем выделенные реплеи
-            For Each DeleteList As ListViewItem In lvReplays.SelectedItems
+            For Each Replay As ListViewItem In lvReplays.SelectedItems
                 ' Each file has its own Try, so one failure does not stop the rest. The item stays
                 ' in the list when its delete throws.
                 Try
-                    IO.File.Delete(Path.Combine(tvFolders.SelectedNode.FullPath & "\", DeleteList.Text & ".rep"))
-                    DeleteList.Remove()
+                    IO.File.Delete(Path.Combine(tvFolders.SelectedNode.FullPath & "\", Replay.Text & ".rep"))
+                    Replay.Remove()
                 Catch ex As Exception
 
                 End Try

@@ -4,21 +4,21 @@ Public Class frmUpdater
     Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         Me.Close()
     End Sub
-    Private Sub frmProgramUpdate_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmUpdater_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         State = "Ready"
         HTTPStatus = ""
         FullSize = 0
         Downloaded = 0
         cmdDownload_Click(Nothing, Nothing)
-        Me.lvInfo.Items.Add("Текущая версия программы").SubItems.Add("1.3")
+        Me.lvInfo.Items.Add("Текущая версия программы").SubItems.Add(ProgramVersion)
         Me.lvInfo.Items.Add("Последняя доступная версия").SubItems.Add("прием...")
     End Sub
     Private Sub DownloadFile(ByVal url As String)
         Try
-            Dim sfile As HttpWebRequest
-            sfile = WebRequest.Create(url)
-            sfile.Method = "GET"
-            Using myResponse As WebResponse = sfile.GetResponse()
+            Dim Request As HttpWebRequest
+            Request = WebRequest.Create(url)
+            Request.Method = "GET"
+            Using myResponse As WebResponse = Request.GetResponse()
                 Me.FullSize = myResponse.ContentLength
                 Using stream As Stream = myResponse.GetResponseStream
                     ' Read the bytes in responseStream and copy them to content.  
@@ -45,13 +45,13 @@ Public Class frmUpdater
             totalRead += bytesRead
             Me.Downloaded = totalRead
         Loop While bytesRead > 0
-        Dim Return_Previous As Byte() = New Byte(totalRead - 1) {}
+        Dim Result As Byte() = New Byte(totalRead - 1) {}
         Dim t As Integer = 0
         For Each arr As Byte() In Data
-            Array.Copy(arr, 0, Return_Previous, t, arr.Length)
+            Array.Copy(arr, 0, Result, t, arr.Length)
             t += arr.Length
         Next
-        Return Return_Previous
+        Return Result
     End Function
 
     Private Sub cmdDownload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDownload.Click
@@ -111,7 +111,7 @@ SaveFromTemp:
             Dim VerS As String = FileData.Substring(16, FileData.Length - 16)
             Me.lvInfo.Items(1).SubItems(1).Text = VerS
             ' Нормально, версия есть. Проверяем её больше ли текущей
-            If CDbl(VerS.Replace(".", ",")) <= CDbl("1.3".Replace(".", ",")) Then
+            If CDbl(VerS.Replace(".", ",")) <= CDbl(ProgramVersion.Replace(".", ",")) Then
                 ' Если нет, значит новее версии нет. Значит данная уже готова.
                 Me.State = "Ready"
                 Me.lblStatus.Text = "Программа не нуждается в обновлении"

@@ -4,8 +4,8 @@ Imports EvdeLix
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' The replay rules that every job rests on: parsing, naming, game type, durations, unique names
-''' and ratings.
+''' The replay rules that renaming, the browser and the details window rest on: parsing, naming,
+''' game type, durations, unique names and ratings.
 ''' </summary>
 Public Class ReplayRulesTests
     Private ReadOnly Folder As String = ReplayFile.NewFolder()

@@ -9,18 +9,18 @@ Namespace My
         Private Sub MyApplication_Startup(sender As Object, e As _
 Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
             LoadClanTags()
-            Dim State As String
+            Dim Argument As String
             ' One argument holds a three-letter command then a path: "InfC:\a.rep" gives "Inf" and
             ' "C:\a.rep".
             If e.CommandLine.Count = 1 Then
-                State = e.CommandLine.Last
-                If State.Length < 4 Then Exit Sub
-                Dim Command As String = State.Substring(0, 3)
-                State = State.Substring(3, State.Length - 3)
+                Argument = e.CommandLine.Last
+                If Argument.Length < 4 Then Exit Sub
+                Dim Command As String = Argument.Substring(0, 3)
+                Argument = Argument.Substring(3, Argument.Length - 3)
                 Select Case Command
-                    Case "Inf" : Me.MainForm = ShowReplayInfo(State)
-                    Case "Ply" : Me.MainForm = PlayReplay(State)
-                    Case "Ren" : ReplaysToRename.Add(State)
+                    Case "Inf" : Me.MainForm = ShowReplayInfo(Argument)
+                    Case "Ply" : Me.MainForm = PlayReplay(Argument)
+                    Case "Ren" : ReplaysToRename.Add(Argument)
                                  ' Cancelling startup keeps any main form from opening for a
                                  ' rename request.
                                  RunFileRenaming() : e.Cancel = True
@@ -32,14 +32,14 @@ Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
 As Microsoft.VisualBasic.ApplicationServices.StartupNextInstanceEventArgs) _
 Handles Me.StartupNextInstance
             If e.CommandLine.Count = 1 Then
-                Dim State As String = e.CommandLine.Last
-                If State.Length > 3 Then
-                    Dim Command As String = State.Substring(0, 3)
-                    State = State.Substring(3, State.Length - 3)
+                Dim Argument As String = e.CommandLine.Last
+                If Argument.Length > 3 Then
+                    Dim Command As String = Argument.Substring(0, 3)
+                    Argument = Argument.Substring(3, Argument.Length - 3)
                     Select Case Command
-                        Case "Inf" : ShowReplayInfo(State)
-                        Case "Ply" : PlayReplay(State)
-                        Case "Ren" : ReplaysToRename.Add(State)
+                        Case "Inf" : ShowReplayInfo(Argument)
+                        Case "Ply" : PlayReplay(Argument)
+                        Case "Ren" : ReplaysToRename.Add(Argument)
                                      ' Renaming starts only when this entry is the first one
                                      ' queued.
                                      If ReplaysToRename.Count = 1 Then RunFileRenaming()
