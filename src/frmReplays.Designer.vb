@@ -58,9 +58,9 @@ Partial Class frmReplays
         Me.cmtsRefreshAll = New System.Windows.Forms.ToolStripMenuItem()
         Me.spltMain = New System.Windows.Forms.SplitContainer()
         Me.lvReplays = New System.Windows.Forms.ListView()
-        Me.ndReplay = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
-        Me.ndArmies = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
-        Me.ndMapName = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.chReplay = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.chArmies = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.chMapName = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.cmReplays = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.mnuContextPlayReplay = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripSeparator()
@@ -521,7 +521,7 @@ Partial Class frmReplays
         'lvReplays
         '
         Me.lvReplays.AllowColumnReorder = True
-        Me.lvReplays.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ndReplay, Me.ndArmies, Me.ndMapName})
+        Me.lvReplays.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.chReplay, Me.chArmies, Me.chMapName})
         Me.lvReplays.ContextMenuStrip = Me.cmReplays
         Me.lvReplays.Cursor = System.Windows.Forms.Cursors.Default
         Me.lvReplays.Dock = System.Windows.Forms.DockStyle.Fill
@@ -538,20 +538,20 @@ Partial Class frmReplays
         Me.lvReplays.UseCompatibleStateImageBehavior = False
         Me.lvReplays.View = System.Windows.Forms.View.Details
         '
-        'ndReplay
+        'chReplay
         '
-        Me.ndReplay.Text = "Реплей"
-        Me.ndReplay.Width = 297
+        Me.chReplay.Text = "Реплей"
+        Me.chReplay.Width = 297
         '
-        'ndArmies
+        'chArmies
         '
-        Me.ndArmies.Text = "Армии игроков"
-        Me.ndArmies.Width = 175
+        Me.chArmies.Text = "Армии игроков"
+        Me.chArmies.Width = 175
         '
-        'ndMapName
+        'chMapName
         '
-        Me.ndMapName.Text = "Карта"
-        Me.ndMapName.Width = 130
+        Me.chMapName.Text = "Карта"
+        Me.chMapName.Width = 130
         '
         'cmReplays
         '

@@ -17,9 +17,9 @@ Partial Public Class frmReplays
     Friend WithEvents chUID As System.Windows.Forms.ColumnHeader
     Friend WithEvents picMapImage As System.Windows.Forms.PictureBox
     Friend WithEvents chPlayer As System.Windows.Forms.ColumnHeader
-    Friend WithEvents ndReplay As System.Windows.Forms.ColumnHeader
-    Friend WithEvents ndArmies As System.Windows.Forms.ColumnHeader
-    Friend WithEvents ndMapName As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chReplay As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chArmies As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chMapName As System.Windows.Forms.ColumnHeader
     Friend WithEvents tsLabelGameType As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents tsLabelGameTime As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents tsLabelGameRate As System.Windows.Forms.ToolStripStatusLabel
